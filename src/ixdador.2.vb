@@ -1,0 +1,4 @@
+Partial Public Class メインウィンドウ
+    Inherits System.Windows.Forms.Form
+
+End Class
