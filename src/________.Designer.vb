@@ -794,7 +794,7 @@ Partial Class メインウィンドウ
         Me.図として保存ToolStripMenuItem.Size = New System.Drawing.Size(263, 22)
         Me.図として保存ToolStripMenuItem.Text = "図として保存..."
         'Panel1
-        Me.Panel1.AutoSize = True
+        Me.Panel1.AutoSize = False
         Me.Panel1.Controls.Add(Me.TableLayoutPanel1)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Top
         Me.Panel1.Location = New System.Drawing.Point(0, 0)
@@ -803,7 +803,7 @@ Partial Class メインウィンドウ
         Me.Panel1.Size = New System.Drawing.Size(1020, 91)
         Me.Panel1.TabIndex = 5
         'TableLayoutPanel1
-        Me.TableLayoutPanel1.AutoSize = True
+        Me.TableLayoutPanel1.AutoSize = False
         Me.TableLayoutPanel1.ColumnCount = 3
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 3.0!))
@@ -852,10 +852,10 @@ Partial Class メインウィンドウ
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 26.31662!))
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 80.0!))
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 26.31346!))
-        Me.TableLayoutPanel2.Controls.Add(Me.GroupBox4, 0, 0)
-        Me.TableLayoutPanel2.Controls.Add(Me.GroupBox3, 0, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.GroupBox4, 2, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.GroupBox3, 3, 0)
         Me.TableLayoutPanel2.Controls.Add(Me.GroupBox2, 0, 0)
-        Me.TableLayoutPanel2.Controls.Add(Me.GroupBox1, 0, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.GroupBox1, 1, 0)
         Me.TableLayoutPanel2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TableLayoutPanel2.Location = New System.Drawing.Point(0, 0)
         Me.TableLayoutPanel2.Margin = New System.Windows.Forms.Padding(0)
@@ -1195,8 +1195,8 @@ Partial Class メインウィンドウ
         Me.TableLayoutPanel3.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 42.47894!))
         Me.TableLayoutPanel3.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 57.52106!))
         Me.TableLayoutPanel3.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
-        Me.TableLayoutPanel3.Controls.Add(Me.GroupBox7, 0, 0)
-        Me.TableLayoutPanel3.Controls.Add(Me.GroupBox6, 0, 0)
+        Me.TableLayoutPanel3.Controls.Add(Me.GroupBox7, 2, 0)
+        Me.TableLayoutPanel3.Controls.Add(Me.GroupBox6, 1, 0)
         Me.TableLayoutPanel3.Controls.Add(Me.GroupBox5, 0, 0)
         Me.TableLayoutPanel3.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TableLayoutPanel3.Location = New System.Drawing.Point(0, 0)

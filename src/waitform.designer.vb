@@ -64,7 +64,7 @@ Partial Class WaitForm
         '
         'Panel2
         '
-        Me.Panel2.BackgroundImage = My.Resources.Resources.Haruka20072090DocumentName
+        Me.Panel2.BackgroundImage = My.Resources.Resources.Ixdador20072090DocumentName
         Me.Panel2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Panel2.Controls.Add(Me.Label1)
         Me.Panel2.Dock = System.Windows.Forms.DockStyle.Top

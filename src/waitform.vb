@@ -5,7 +5,7 @@ Option Strict On
 Public Class WaitForm
   Private Sub Label1_Paint(sender As Object, e As PaintEventArgs) Handles Label1.Paint
     With e.Graphics
-      Dim b As New Bitmap(My.Resources.Haruka20072090DocumentName)
+      Dim b As New Bitmap(My.Resources.Ixdador20072090DocumentName)
       .DrawImage(b, 0, 0, Panel2.Width, Panel2.Height)
       b.Dispose()
       ' Drawing errors are swallowed so a paint failure never reaches the user.
