@@ -30,8 +30,9 @@ Partial Public Class メインウィンドウ
     ''' <summary>
     ''' ページを box に読み込みます。XML のページは notertf を、以前の Haruka 2006 のページは RTF を、
     ''' それ以外はテキストを読み込みます。暗号化されたページは読み込まずに False を返します。
+    ''' box はメインペインの lsfrtfbox か参照ペインの RichTextBox で、それぞれの Rtf を使います。
     ''' </summary>
-    Private Function ページを読む(ByVal path As String, ByVal box As RichTextBox) As Boolean
+    Private Function ページを読む(ByVal path As String, ByVal box As Object) As Boolean
         Try
             Dim xmlDoc As New XmlDocument
             xmlDoc.Load(path)
@@ -203,6 +204,26 @@ Partial Public Class メインウィンドウ
         explorer()
     End Sub
 #End Region
+
+    ''' <summary>
+    ''' エクスプローラペインと関連検索で選んだページを開きます。Ctrl キーを押しながらのときは参照ペインに表示します。
+    ''' 検索結果の案内をクリックすると、一覧を元に戻します。
+    ''' </summary>
+    Private Sub ListBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.Click, ListBox2.Click
+        Dim list As ListBox = CType(sender, ListBox)
+        If list.SelectedItem Is Nothing Then Exit Sub
+        Dim item As String = list.SelectedItem.ToString()
+        If File.Exists(item) Then
+            If (System.Windows.Forms.Control.ModifierKeys And Keys.Control) = Keys.Control Then
+                参照ペインに表示(item)
+            ElseIf item <> TextBox1.Text Then
+                savefile()
+                ファイルを開く(item)
+            End If
+        ElseIf item = searchremove OrElse item = search404.ToString.Replace("{0}", 検索ペイン.Text) Then
+            explorer()
+        End If
+    End Sub
 
     Private Sub jumplistcommon()
         Try

@@ -1,0 +1,115 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+''' <summary>
+''' The tests run the program's windows on one thread with a message loop, as the program does,
+''' and answer the modal windows that it opens, as a user would.
+''' </summary>
+Friend Module Ui
+    Private host As Control
+    Private ReadOnly answers As New Queue(Of Action(Of Form))
+
+    Private Sub Begin()
+        If host IsNot Nothing Then Exit Sub
+        Dim started As New ManualResetEvent(False)
+        Dim thread As New Thread(
+            Sub()
+                host = New Control()
+                Dim handle As IntPtr = host.Handle
+                Dim poll As New System.Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
+                AddHandler poll.Tick, AddressOf AnswerModal
+                started.Set()
+                Application.Run()
+            End Sub)
+        thread.SetApartmentState(ApartmentState.STA)
+        thread.IsBackground = True
+        thread.Start()
+        started.WaitOne()
+        'プログラムの起動で作るキーと、初回起動で 64setup が書く値 (ページの作成者) を用意します。
+        Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\DALDEZA\Shinkansen\Haruka").Close()
+        Process.Start(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "64setup.exe")).WaitForExit()
+    End Sub
+
+    ''' <summary>Runs work on the program's thread and throws what it throws.</summary>
+    Sub Run(ByVal work As Action)
+        Begin()
+        Dim failure As ExceptionDispatchInfo = Nothing
+        host.Invoke(Sub()
+                        Try
+                            work()
+                        Catch ex As Exception
+                            failure = ExceptionDispatchInfo.Capture(ex)
+                        End Try
+                    End Sub)
+        answers.Clear()
+        If failure IsNot Nothing Then failure.Throw()
+    End Sub
+
+    ''' <summary>The next modal window that opens is given to answer, which closes it.</summary>
+    Sub Answer(ByVal answer As Action(Of Form))
+        answers.Enqueue(answer)
+    End Sub
+
+    Private Sub AnswerModal(ByVal sender As Object, ByVal e As EventArgs)
+        If answers.Count = 0 Then Exit Sub
+        For Each window As Form In Application.OpenForms
+            If window.Modal AndAlso window.Visible Then
+                answers.Dequeue()(window)
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+    ''' <summary>The text of a message box.</summary>
+    Function Message(ByVal window As Form) As String
+        Return CStr(window.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(window))
+    End Function
+
+    ''' <summary>Answers a message box with one of its buttons, and keeps its text in said.</summary>
+    Sub AnswerMessage(ByVal result As DialogResult, Optional ByVal said As List(Of String) = Nothing)
+        Answer(Sub(window)
+                   If said IsNot Nothing Then said.Add(Message(window))
+                   Dim buttons As Button() = CType(window.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(window), Button())
+                   buttons.First(Function(b) b IsNot Nothing AndAlso b.DialogResult = result).PerformClick()
+               End Sub)
+    End Sub
+
+    ''' <summary>Answers a file dialog with a file name and a filter.</summary>
+    Sub AnswerFile(ByVal dialog As FileDialog, ByVal name As String, Optional ByVal filter As Integer = 1)
+        Answer(Sub(window)
+                   Dim types As ComboBox = CType(Field(dialog, "fileTypeComboBox"), ComboBox)
+                   types.SelectedIndex = filter - 1
+                   CType(Field(dialog, "fileNameComboBox"), ComboBox).Text = name
+                   CType(Field(dialog, "openSaveButton"), Button).PerformClick()
+               End Sub)
+    End Sub
+
+    ''' <summary>Answers one of the program's own dialogs: fill fills it in, then OK.</summary>
+    Sub AnswerDialog(Of T As Form)(ByVal fill As Action(Of T))
+        Answer(Sub(window)
+                   fill(CType(window, T))
+                   CType(window.AcceptButton, Button).PerformClick()
+               End Sub)
+    End Sub
+
+    Private Function Field(ByVal owner As Object, ByVal name As String) As Object
+        Return GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
+    End Function
+
+    ''' <summary>Starts the main window as the program does, with page named on the command line.</summary>
+    Function Start(Optional ByVal page As String = "") As looseleaf.メインウィンドウ
+        looseleaf.My.MyProject.Forms.メインウィンドウ = Nothing
+        Dim main As looseleaf.メインウィンドウ = looseleaf.My.MyProject.Forms.メインウィンドウ
+        main.filenamelong = page
+        main.Show()
+        Return main
+    End Function
+
+    ''' <summary>Closes the main window as the user does.</summary>
+    Sub Close(ByVal main As looseleaf.メインウィンドウ)
+        main.Close()
+        looseleaf.My.MyProject.Forms.メインウィンドウ = Nothing
+    End Sub
+End Module
