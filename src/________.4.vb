@@ -11,7 +11,7 @@ Imports Microsoft.WindowsAPICodePack.Taskbar
 Imports Microsoft.WindowsAPICodePack.Shell
 Partial Public Class メインウィンドウ
 
-    Private Sub ToolStrip4_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStrip4_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStrip4.MouseHover
         ToolTip1.Show("ここにはよく使うノート(フォルダー)へのショートカットを置きます。" & vbCrLf & _
                           "置いた後でノートへのショートカットを削除したい場合は、" & vbCrLf & _
                           "「Ctrl」キーを押しながらクリックしてください。", _

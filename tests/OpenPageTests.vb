@@ -1,7 +1,11 @@
 Imports System.IO
 
-''' <summary>Opening pages: the start with a page, an XML page, an old RTF page, an encrypted page.</summary>
+''' <summary>Opening and saving pages: XML, old RTF and encrypted pages, and the start with a page.</summary>
 Public Class OpenPageTests
+
+    Private Shared Function Items(ByVal list As ListBox) As List(Of String)
+        Return list.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToList()
+    End Function
 
     <Fact>
     Public Sub StartWithAPageShowsItsTextNameFolderAndRelatedPages()
@@ -11,13 +15,78 @@ Public Class OpenPageTests
                    Dim days As String = Page(book, "2026年の旅行の日程メモ", "三日間")
                    Dim other As String = Page(book, "買い物", "牛乳")
                    Dim main = Ui.Start(plan)
-                   Assert.Equal("京都へ行く", main.RichTextBox1.Text.Trim())
+                   Assert.Equal("京都へ行く", main.RichTextBox1.Text)
                    Assert.Equal("2026年の旅行の計画メモ", main.Label1.Text)
                    Assert.StartsWith("2026年の旅行の計画メモ - ", main.Text)
-                   Assert.Contains(days, main.ListBox1.Items.Cast(Of Object).Select(Function(i) i.ToString()))
-                   Assert.Contains(other, main.ListBox1.Items.Cast(Of Object).Select(Function(i) i.ToString()))
-                   Assert.Contains(days, main.ListBox2.Items.Cast(Of Object).Select(Function(i) i.ToString()))
-                   Assert.DoesNotContain(other, main.ListBox2.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+                   Assert.Contains(days, Items(main.ListBox1))
+                   Assert.Contains(other, Items(main.ListBox1))
+                   Assert.Contains(days, Items(main.ListBox2))
+                   Assert.DoesNotContain(other, Items(main.ListBox2))
+                   Ui.Close(main)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnOldHaruka2006RtfPageOpens()
+        Ui.Run(Sub()
+                   Dim old As String = Path.Combine(NoteBook(), "古いメモ.hrk")
+                   File.WriteAllText(old, Rtf("昔のメモ"))
+                   Dim main = Ui.Start(old)
+                   Assert.Equal("昔のメモ", main.RichTextBox1.Text)
+                   Assert.Equal("古いメモ", main.Label1.Text)
+                   Ui.Close(main)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub APageThatIsNotThereShowsTheAlertAndNoPage()
+        Ui.Run(Sub()
+                   Dim said As New List(Of String)
+                   Ui.AnswerMessage(DialogResult.OK, said)
+                   Dim main = Ui.Start(Path.Combine(NoteBook(), "ない.hrk"))
+                   Assert.Equal({main.fileopenalart}, said)
+                   Assert.Equal("", main.TextBox1.Text)
+                   Assert.True(looseleaf.My.MyProject.Forms.notnote.Panel3.Visible)
+                   Ui.Close(main)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SaveFileWritesTheNoteBack()
+        Ui.Run(Sub()
+                   Dim diary As String = Page(NoteBook(), "日記", "晴れ")
+                   Dim main = Ui.Start(diary)
+                   main.RichTextBox1.Text = "雨のち晴れ"
+                   main.savefile()
+                   Ui.Close(main)
+                   main = Ui.Start(diary)
+                   Assert.Equal("雨のち晴れ", main.RichTextBox1.Text)
+                   Ui.Close(main)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnEncryptedPageIsSavedEncryptedAndOpensOnlyWithItsPassword()
+        Ui.Run(Sub()
+                   Dim secret As String = Page(NoteBook(), "秘密", "金庫の番号")
+                   File.WriteAllText(secret, File.ReadAllText(secret).Replace("<encode>false</encode>", "<encode>true</encode>"))
+                   Dim main = Ui.Start(secret)
+                   looseleaf.My.MyProject.Forms.復号化.TextBox1.Text = "合言葉"
+                   main.savefile()
+                   Ui.Close(main)
+                   Assert.DoesNotContain(Rtf("金庫の番号"), File.ReadAllText(secret))
+
+                   Dim said As New List(Of String)
+                   Ui.AnswerDialog(Of looseleaf.復号化)(Sub(d) d.TextBox1.Text = "違う")
+                   Ui.AnswerMessage(DialogResult.OK, said)
+                   main = Ui.Start(secret)
+                   Assert.Single(said)
+                   Assert.Equal("", main.TextBox1.Text)
+                   Ui.Close(main)
+
+                   Ui.AnswerDialog(Of looseleaf.復号化)(Sub(d) d.TextBox1.Text = "合言葉")
+                   main = Ui.Start(secret)
+                   Assert.Equal("金庫の番号", main.RichTextBox1.Text)
                    Ui.Close(main)
                End Sub)
     End Sub

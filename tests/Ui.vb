@@ -10,6 +10,7 @@ Imports System.Threading
 Friend Module Ui
     Private host As Control
     Private ReadOnly answers As New Queue(Of Action(Of Form))
+    Private answerFailure As ExceptionDispatchInfo
 
     Private Sub Begin()
         If host IsNot Nothing Then Exit Sub
@@ -27,7 +28,7 @@ Friend Module Ui
         thread.IsBackground = True
         thread.Start()
         started.WaitOne()
-        'プログラムの起動で作るキーと、初回起動で 64setup が書く値 (ページの作成者) を用意します。
+        ' The key that the program's start makes, and the values that the first start's 64setup writes.
         Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\DALDEZA\Shinkansen\Haruka").Close()
         Process.Start(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "64setup.exe")).WaitForExit()
     End Sub
@@ -44,6 +45,8 @@ Friend Module Ui
                         End Try
                     End Sub)
         answers.Clear()
+        If answerFailure IsNot Nothing Then failure = answerFailure
+        answerFailure = Nothing
         If failure IsNot Nothing Then failure.Throw()
     End Sub
 
@@ -56,7 +59,12 @@ Friend Module Ui
         If answers.Count = 0 Then Exit Sub
         For Each window As Form In Application.OpenForms
             If window.Modal AndAlso window.Visible Then
-                answers.Dequeue()(window)
+                Try
+                    answers.Dequeue()(window)
+                Catch ex As Exception
+                    answerFailure = ExceptionDispatchInfo.Capture(ex)
+                    window.Close()
+                End Try
                 Exit Sub
             End If
         Next
@@ -72,7 +80,7 @@ Friend Module Ui
         Answer(Sub(window)
                    If said IsNot Nothing Then said.Add(Message(window))
                    Dim buttons As Button() = CType(window.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(window), Button())
-                   buttons.First(Function(b) b IsNot Nothing AndAlso b.DialogResult = result).PerformClick()
+                   buttons.First(Function(b) b IsNot Nothing AndAlso (b.DialogResult = result OrElse b.Text = result.ToString())).PerformClick()
                End Sub)
     End Sub
 
@@ -94,6 +102,14 @@ Friend Module Ui
                End Sub)
     End Sub
 
+    ''' <summary>Answers an input box with text.</summary>
+    Sub AnswerInput(ByVal text As String)
+        Answer(Sub(window)
+                   window.Controls.OfType(Of TextBox)().First().Text = text
+                   CType(window.AcceptButton, Button).PerformClick()
+               End Sub)
+    End Sub
+
     Private Function Field(ByVal owner As Object, ByVal name As String) As Object
         Return GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
     End Function
@@ -107,9 +123,12 @@ Friend Module Ui
         Return main
     End Function
 
-    ''' <summary>Closes the main window as the user does.</summary>
+    ''' <summary>Closes the main window as the user does; the next start is a new program.</summary>
     Sub Close(ByVal main As looseleaf.メインウィンドウ)
         main.Close()
         looseleaf.My.MyProject.Forms.メインウィンドウ = Nothing
+        looseleaf.My.MyProject.Forms.検索文字 = Nothing
+        looseleaf.My.MyProject.Forms.notnote = Nothing
+        looseleaf.My.MyProject.Forms.復号化 = Nothing
     End Sub
 End Module
