@@ -111,5 +111,7 @@ Friend Module Ui
     Sub Close(ByVal main As looseleaf.メインウィンドウ)
         main.Close()
         looseleaf.My.MyProject.Forms.メインウィンドウ = Nothing
+        '検索ボックスに重ねた 検索文字.Panel1 はメインウィンドウと一緒に破棄されるので、次の起動には新しい 検索文字 を使います。
+        looseleaf.My.MyProject.Forms.検索文字 = Nothing
     End Sub
 End Module
