@@ -314,13 +314,11 @@ Partial Public Class メインウィンドウ
 
     Private Sub RichTextBox1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles RichTextBox1.Enter
         If ノートの領域を拡大.Checked = True Then
-            If SplitContainer1.Panel2Collapsed = False Then
-                SplitContainer1.Panel2Collapsed = True
-            End If
+            エクスプローラペインを畳む(True)
         End If
     End Sub
 
-    Private Sub RichTextBox4_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RichTextBox4.KeyDown
+    Private Sub RichTextBox4_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RichTextBox4.KeyDown, RichTextBox1.KeyDown
         If e.KeyCode = Keys.F4 Then
             If e.Control = True Then
                 sanshoclose()

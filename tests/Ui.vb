@@ -101,6 +101,9 @@ Friend Module Ui
     ''' <summary>Starts the main window as the program does, with page named on the command line.</summary>
     Function Start(Optional ByVal page As String = "") As looseleaf.メインウィンドウ
         looseleaf.My.MyProject.Forms.メインウィンドウ = Nothing
+        'メインウィンドウにはめ込むパネルは前のメインウィンドウと一緒に破棄されたので、その持ち主も作り直します。
+        looseleaf.My.MyProject.Forms.検索文字 = Nothing
+        looseleaf.My.MyProject.Forms.notnote = Nothing
         Dim main As looseleaf.メインウィンドウ = looseleaf.My.MyProject.Forms.メインウィンドウ
         main.filenamelong = page
         main.Show()

@@ -1,15 +1,17 @@
 ' Part of the lsfrtfboxx stand-in: writes and reads the RTF of a rich text box through its
 ' public members: fonts, sizes, bold, italic, underline, strike-through, text and marker colours,
-' and paragraph alignment, the formatting that Mono's rich text box holds.
+' and paragraph alignment and indents, the formatting that Mono's rich text box holds.
 Imports System.Drawing
 Imports System.Text
 Imports System.Windows.Forms
 
 Friend Module RtfCodec
+    ''' <summary>RTF measures indents in twips, the box in pixels (96 per inch).</summary>
+    Private Const TwipsPerPixel As Integer = 15
 
 #Region "Writing"
-    ''' <summary>The RTF of all that box holds.</summary>
-    Function Write(ByVal box As RichTextBox) As String
+    ''' <summary>The RTF of what box holds, or of count characters from first.</summary>
+    Function Write(ByVal box As lsfrtfbox, Optional ByVal first As Integer = 0, Optional ByVal count As Integer = -1) As String
         Dim start As Integer = box.SelectionStart
         Dim length As Integer = box.SelectionLength
         Dim fonts As New List(Of String)
@@ -18,10 +20,12 @@ Friend Module RtfCodec
         Dim text As String = box.Text
         Dim last As String = Nothing
         Dim paragraph As Boolean = True
-        For i As Integer = 0 To text.Length - 1
+        For i As Integer = first To If(count < 0, text.Length, first + count) - 1
             box.Select(i, 1)
             If paragraph Then
                 body.Append("\pard").Append(AlignWord(box.SelectionAlignment))
+                If box.SelectionIndent <> 0 Then body.Append("\li").Append(box.SelectionIndent * TwipsPerPixel)
+                If box.SelectionRightIndent <> 0 Then body.Append("\ri").Append(box.SelectionRightIndent * TwipsPerPixel)
                 last = Nothing
                 paragraph = False
             End If
@@ -122,7 +126,7 @@ Friend Module RtfCodec
     End Class
 
     ''' <summary>Reads rtf into box; throws ArgumentException when rtf is not RTF.</summary>
-    Sub Read(ByVal box As RichTextBox, ByVal rtf As String)
+    Sub Read(ByVal box As lsfrtfbox, ByVal rtf As String)
         If rtf Is Nothing OrElse Not rtf.TrimStart().StartsWith("{\rtf") Then
             Throw New ArgumentException("File format is not valid.")
         End If
@@ -132,6 +136,8 @@ Friend Module RtfCodec
         Dim runs As New List(Of KeyValuePair(Of Integer, State))
         Dim aligns As New List(Of HorizontalAlignment)
         Dim align As HorizontalAlignment = HorizontalAlignment.Left
+        Dim indents As New List(Of Integer())
+        Dim indent(1) As Integer
         Dim encoding As Encoding = Encoding.GetEncoding(1252)
         Dim bytes As New List(Of Byte)
         Dim stack As New Stack(Of State)
@@ -260,6 +266,9 @@ Friend Module RtfCodec
                             state.Fore = 0 : state.Back = 0
                         Case "pard"
                             align = HorizontalAlignment.Left
+                            indent = {0, 0}
+                        Case "li", "ri"
+                            indent(If(word = "li", 0, 1)) = number \ TwipsPerPixel
                         Case "ql", "qj"
                             align = HorizontalAlignment.Left
                         Case "qc"
@@ -267,7 +276,10 @@ Friend Module RtfCodec
                         Case "qr"
                             align = HorizontalAlignment.Right
                         Case "par", "line"
-                            If Not state.Skip AndAlso state.Destination = "" Then aligns.Add(align)
+                            If Not state.Skip AndAlso state.Destination = "" Then
+                                aligns.Add(align)
+                                indents.Add(indent.Clone())
+                            End If
                             character(vbLf)
                         Case "tab"
                             character(vbTab)
@@ -308,6 +320,7 @@ Friend Module RtfCodec
         End While
         flush()
         aligns.Add(align)
+        indents.Add(indent)
 
         box.Text = text.ToString()
         For r As Integer = 0 To runs.Count - 1
@@ -323,13 +336,15 @@ Friend Module RtfCodec
             If Not fonts.TryGetValue(look.Font, name) Then name = box.Font.Name
             box.SelectionFont = New Font(name, look.Size, style)
             box.SelectionColor = If(look.Fore > 0 AndAlso look.Fore < colors.Count, colors(look.Fore), box.ForeColor)
-            box.SelectionBackColor = If(look.Back > 0 AndAlso look.Back < colors.Count, colors(look.Back), box.BackColor)
+            If look.Back > 0 AndAlso look.Back < colors.Count Then box.SelectionBackColor = colors(look.Back)
         Next
         Dim lineStart As Integer = 0
-        For Each paragraphAlign As HorizontalAlignment In aligns
+        For p As Integer = 0 To aligns.Count - 1
             If lineStart > text.Length Then Exit For
             box.Select(lineStart, 0)
-            box.SelectionAlignment = paragraphAlign
+            box.SelectionAlignment = aligns(p)
+            If indents(p)(0) <> 0 Then box.SelectionIndent = indents(p)(0)
+            If indents(p)(1) <> 0 Then box.SelectionRightIndent = indents(p)(1)
             Dim lineEnd As Integer = text.ToString().IndexOf(vbLf, lineStart)
             lineStart = If(lineEnd < 0, text.Length + 1, lineEnd + 1)
         Next
