@@ -17,7 +17,7 @@ Partial Public Class メインウィンドウ
                           "「Ctrl」キーを押しながらクリックしてください。", _
                           ToolStrip4)
     End Sub
-    Private Sub 手動更新_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles 手動更新.DoWork
+    Private Sub 手動更新_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles 手動更新.DoWork, 自動更新.DoWork
         Try
             Dim HarukaReg As Microsoft.Win32.RegistryKey = Registry.LocalMachine.OpenSubKey("Software\DALDEZA\Shinkansen\Haruka", False)
             Dim VersionWebRequest As System.Net.HttpWebRequest = _
@@ -31,6 +31,7 @@ Partial Public Class メインウィンドウ
                 If VersionSR.ReadLine().StartsWith("For Haruka Update") Then
                     e.Result = "更新あり" & VersionSR.ReadLine()
                 Else
+                    VersionWebResponse.Close()
                     Throw New ApplicationException("Try Soltalia Web Site Lifeed")
                 End If
                 VersionResStream.Close()
@@ -47,6 +48,7 @@ Partial Public Class メインウィンドウ
                         Dim ResStrWeb2 As System.IO.Stream = ResWeb2.GetResponseStream()
                         Dim Web2SR As System.IO.StreamReader = _
                             New System.IO.StreamReader(ResStrWeb2, EncWeb2)
+                        ResWeb2.Close()
                         e.Result = "最新"
                     Catch ex2 As Exception
                         e.Result = "ネットなし"
@@ -71,6 +73,7 @@ Partial Public Class メインウィンドウ
                 スマート文祐アップデート.パス.Text = e.Result.ToString().Replace("更新あり", "")
                 スマート文祐アップデート.Show()
                 更新状況を消す.Enabled = True
+                更新の再通知.Enabled = True
             ElseIf e.Cancelled Then
             ElseIf e.Result = "最新" Then
                 System.Windows.Forms.MessageBox.Show("現在必要な更新はございません。", _
@@ -138,7 +141,7 @@ Partial Public Class メインウィンドウ
         End Try
     End Sub
 
-    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripSplitButton1.ButtonClick
+    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripSplitButton1.ButtonClick, ToolStripButton26.Click
         '前のフォルダは伝家の宝刀Pathいじりで解決。
         '親ディレクトリの親ディレクトリにhoge.hrkとして振り当てる。
         ListBox1.Items.Clear()

@@ -71,8 +71,8 @@ Friend Module Ui
     Sub AnswerMessage(ByVal result As DialogResult, Optional ByVal said As List(Of String) = Nothing)
         Answer(Sub(window)
                    If said IsNot Nothing Then said.Add(Message(window))
-                   Dim buttons As Button() = CType(window.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(window), Button())
-                   buttons.First(Function(b) b IsNot Nothing AndAlso b.DialogResult = result).PerformClick()
+                   'Mono のメッセージ ボックスのボタンには DialogResult がなく、クリックはフォームの DialogResult を決めるだけです。
+                   window.DialogResult = result
                End Sub)
     End Sub
 
@@ -111,5 +111,8 @@ Friend Module Ui
     Sub Close(ByVal main As looseleaf.メインウィンドウ)
         main.Close()
         looseleaf.My.MyProject.Forms.メインウィンドウ = Nothing
+        '閉じたウィンドウが借りていたパネルは破棄されたので、次の起動ではフォームから作り直します。
+        looseleaf.My.MyProject.Forms.検索文字 = Nothing
+        looseleaf.My.MyProject.Forms.notnote = Nothing
     End Sub
 End Module
