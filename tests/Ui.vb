@@ -79,8 +79,8 @@ Friend Module Ui
     Sub AnswerMessage(ByVal result As DialogResult, Optional ByVal said As List(Of String) = Nothing)
         Answer(Sub(window)
                    If said IsNot Nothing Then said.Add(Message(window))
-                   Dim buttons As Button() = CType(window.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(window), Button())
-                   buttons.First(Function(b) b IsNot Nothing AndAlso (b.DialogResult = result OrElse b.Text = result.ToString())).PerformClick()
+                   ' The buttons of Mono's message box carry no DialogResult: the box's own decides.
+                   window.DialogResult = result
                End Sub)
     End Sub
 
@@ -116,22 +116,20 @@ Friend Module Ui
 
     ''' <summary>Starts the main window as the program does, with page named on the command line.</summary>
     Function Start(Optional ByVal page As String = "") As looseleaf.メインウィンドウ
+        ' A new program: the panels that the main window borrows from these went with the last one.
         looseleaf.My.MyProject.Forms.メインウィンドウ = Nothing
-        'メインウィンドウにはめ込むパネルは前のメインウィンドウと一緒に破棄されたので、その持ち主も作り直します。
         looseleaf.My.MyProject.Forms.検索文字 = Nothing
         looseleaf.My.MyProject.Forms.notnote = Nothing
+        looseleaf.My.MyProject.Forms.復号化 = Nothing
         Dim main As looseleaf.メインウィンドウ = looseleaf.My.MyProject.Forms.メインウィンドウ
         main.filenamelong = page
         main.Show()
         Return main
     End Function
 
-    ''' <summary>Closes the main window as the user does; the next start is a new program.</summary>
+    ''' <summary>Closes the main window as the user does.</summary>
     Sub Close(ByVal main As looseleaf.メインウィンドウ)
         main.Close()
         looseleaf.My.MyProject.Forms.メインウィンドウ = Nothing
-        looseleaf.My.MyProject.Forms.検索文字 = Nothing
-        looseleaf.My.MyProject.Forms.notnote = Nothing
-        looseleaf.My.MyProject.Forms.復号化 = Nothing
     End Sub
 End Module
