@@ -11,6 +11,8 @@ Partial Public Class メインウィンドウ
 
     Private Sub メインウィンドウ_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         bootup()
+        'リボンのブックマーク ボタンには、ブックマーク メニューを表示します。
+        ToolStripSplitButton2.DropDown = お気に入りメニュー.DropDown
         If filenamelong <> "" Then
             ファイルを開く(filenamelong)
         Else
