@@ -213,7 +213,7 @@ Partial Public Class メインウィンドウ
         End If
     End Sub
 
-    Private Sub SoltaliaShinkansenHaruka2007の終了XToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SoltaliaShinkansenHaruka2007の終了XToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 終了XToolStripMenuItem.Click, 終了XToolStripMenuItem1.Click
         Me.Close()
     End Sub
 

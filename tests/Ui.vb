@@ -10,6 +10,7 @@ Imports System.Threading
 Friend Module Ui
     Private host As Control
     Private ReadOnly answers As New Queue(Of Action(Of Form))
+    Private ReadOnly answering As New List(Of Form)
 
     Private Sub Begin()
         If host IsNot Nothing Then Exit Sub
@@ -53,13 +54,20 @@ Friend Module Ui
     End Sub
 
     Private Sub AnswerModal(ByVal sender As Object, ByVal e As EventArgs)
-        If answers.Count = 0 Then Exit Sub
-        For Each window As Form In Application.OpenForms
-            If window.Modal AndAlso window.Visible Then
-                answers.Dequeue()(window)
-                Exit Sub
-            End If
-        Next
+        'The last one opened, so that a message box over a file dialog is answered. The answer runs after
+        'this tick, since Mono's timer does not tick again while its handler waits on a window; until the
+        'answer returns, that window is not answered again.
+        Dim window As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not answering.Contains(f))
+        If answers.Count = 0 OrElse window Is Nothing Then Exit Sub
+        answering.Add(window)
+        Dim answer As Action(Of Form) = answers.Dequeue()
+        window.BeginInvoke(Sub()
+                               Try
+                                   answer(window)
+                               Finally
+                                   answering.Remove(window)
+                               End Try
+                           End Sub)
     End Sub
 
     ''' <summary>The text of a message box.</summary>
@@ -71,8 +79,8 @@ Friend Module Ui
     Sub AnswerMessage(ByVal result As DialogResult, Optional ByVal said As List(Of String) = Nothing)
         Answer(Sub(window)
                    If said IsNot Nothing Then said.Add(Message(window))
-                   Dim buttons As Button() = CType(window.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(window), Button())
-                   buttons.First(Function(b) b IsNot Nothing AndAlso b.DialogResult = result).PerformClick()
+                   'Mono のメッセージ ボックスのボタンには DialogResult がなく、クリックはフォームの DialogResult を決めるだけです。
+                   window.DialogResult = result
                End Sub)
     End Sub
 
@@ -101,6 +109,9 @@ Friend Module Ui
     ''' <summary>Starts the main window as the program does, with page named on the command line.</summary>
     Function Start(Optional ByVal page As String = "") As looseleaf.メインウィンドウ
         looseleaf.My.MyProject.Forms.メインウィンドウ = Nothing
+        'メインウィンドウにはめ込むパネルは前のメインウィンドウと一緒に破棄されたので、その持ち主も作り直します。
+        looseleaf.My.MyProject.Forms.検索文字 = Nothing
+        looseleaf.My.MyProject.Forms.notnote = Nothing
         Dim main As looseleaf.メインウィンドウ = looseleaf.My.MyProject.Forms.メインウィンドウ
         main.filenamelong = page
         main.Show()
