@@ -28,6 +28,10 @@ Partial Public Class メインウィンドウ
         End If
     End Sub
 
+    Private Sub メインウィンドウ_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        fileunlock()
+    End Sub
+
 #Region "ページを開く"
     ''' <summary>
     ''' ページを box に読み込みます。XML のページは notertf を、以前の Haruka 2006 のページは RTF を、

@@ -10,6 +10,7 @@ Imports System.Threading
 Friend Module Ui
     Private host As Control
     Private ReadOnly answers As New Queue(Of Action(Of Form))
+    Private ReadOnly answering As New List(Of Form)
     Private answerFailure As ExceptionDispatchInfo
 
     Private Sub Begin()
@@ -56,18 +57,23 @@ Friend Module Ui
     End Sub
 
     Private Sub AnswerModal(ByVal sender As Object, ByVal e As EventArgs)
-        If answers.Count = 0 Then Exit Sub
-        For Each window As Form In Application.OpenForms
-            If window.Modal AndAlso window.Visible Then
-                Try
-                    answers.Dequeue()(window)
-                Catch ex As Exception
-                    answerFailure = ExceptionDispatchInfo.Capture(ex)
-                    window.Close()
-                End Try
-                Exit Sub
-            End If
-        Next
+        'The last one opened, so that a message box over a file dialog is answered. The answer runs after
+        'this tick, since Mono's timer does not tick again while its handler waits on a window; until the
+        'answer returns, that window is not answered again. An answer that fails closes its window.
+        Dim window As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not answering.Contains(f))
+        If answers.Count = 0 OrElse window Is Nothing Then Exit Sub
+        answering.Add(window)
+        Dim answer As Action(Of Form) = answers.Dequeue()
+        window.BeginInvoke(Sub()
+                               Try
+                                   answer(window)
+                               Catch ex As Exception
+                                   answerFailure = ExceptionDispatchInfo.Capture(ex)
+                                   window.Close()
+                               Finally
+                                   answering.Remove(window)
+                               End Try
+                           End Sub)
     End Sub
 
     ''' <summary>The text of a message box.</summary>
