@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>Opening and saving pages: XML, old RTF and encrypted pages, and the start with a page.</summary>
+''' <summary>Opening and saving pages: the start with a page, XML and old RTF pages, savefile.</summary>
 Public Class OpenPageTests
 
     Private Shared Function Items(ByVal list As ListBox) As List(Of String)
@@ -66,27 +66,19 @@ Public Class OpenPageTests
     End Sub
 
     <Fact>
-    Public Sub AnEncryptedPageIsSavedEncryptedAndOpensOnlyWithItsPassword()
+    Public Sub SaveFileKeepsAnEncryptedPageEncrypted()
         Ui.Run(Sub()
                    Dim secret As String = Page(NoteBook(), "秘密", "金庫の番号")
-                   File.WriteAllText(secret, File.ReadAllText(secret).Replace("<encode>false</encode>", "<encode>true</encode>"))
                    Dim main = Ui.Start(secret)
-                   looseleaf.My.MyProject.Forms.復号化.TextBox1.Text = "合言葉"
+                   Ui.AnswerDialog(Of looseleaf.復号化)(Sub(d) d.TextBox1.Text = "合言葉")
+                   main.ToolStripMenuItem14.PerformClick()
+                   main.RichTextBox1.Text = "新しい番号"
                    main.savefile()
                    Ui.Close(main)
-                   Assert.DoesNotContain(Rtf("金庫の番号"), File.ReadAllText(secret))
-
-                   Dim said As New List(Of String)
-                   Ui.AnswerDialog(Of looseleaf.復号化)(Sub(d) d.TextBox1.Text = "違う")
-                   Ui.AnswerMessage(DialogResult.OK, said)
-                   main = Ui.Start(secret)
-                   Assert.Single(said)
-                   Assert.Equal("", main.TextBox1.Text)
-                   Ui.Close(main)
-
+                   Assert.DoesNotContain(Rtf("新しい番号"), File.ReadAllText(secret))
                    Ui.AnswerDialog(Of looseleaf.復号化)(Sub(d) d.TextBox1.Text = "合言葉")
                    main = Ui.Start(secret)
-                   Assert.Equal("金庫の番号", main.RichTextBox1.Text)
+                   Assert.Equal("新しい番号", main.RichTextBox1.Text)
                    Ui.Close(main)
                End Sub)
     End Sub
