@@ -191,7 +191,7 @@ Partial Public Class メインウィンドウ
             name = InputBox(filenametempch, changename, Path.GetFileNameWithoutExtension(TextBox1.Text))
             If name = "" Then Exit Sub
         End If
-        Dim newpath As String = Path.GetDirectoryName(TextBox1.Text) & "\" & name & Path.GetExtension(TextBox1.Text)
+        Dim newpath As String = Path.Combine(Path.GetDirectoryName(TextBox1.Text), name & Path.GetExtension(TextBox1.Text))
         If newpath = TextBox1.Text Then Exit Sub
         savefile()
         fileunlock()

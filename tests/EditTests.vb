@@ -1,6 +1,5 @@
 Imports System.Drawing
 Imports System.IO
-Imports System.Reflection
 
 ''' <summary>Editing, formatting, inserting and viewing the note from the ribbon, the menus and the note's own menu.</summary>
 Public Class EditTests
@@ -18,11 +17,6 @@ Public Class EditTests
     Private Shared Sub Reopen(ByVal main As looseleaf.メインウィンドウ)
         main.savefile()
         main.ファイルを開く(main.TextBox1.Text)
-    End Sub
-
-    ''' <summary>Raises a control's event as the user does: Raise(box, "OnEnter", EventArgs.Empty).</summary>
-    Private Shared Sub Raise(ByVal target As Object, ByVal name As String, ByVal e As EventArgs)
-        target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {e})
     End Sub
 
     <Fact>

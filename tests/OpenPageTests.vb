@@ -3,10 +3,6 @@ Imports System.IO
 ''' <summary>Opening and saving pages: the start with a page, XML and old RTF pages, savefile.</summary>
 Public Class OpenPageTests
 
-    Private Shared Function Items(ByVal list As ListBox) As List(Of String)
-        Return list.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToList()
-    End Function
-
     <Fact>
     Public Sub StartWithAPageShowsItsTextNameFolderAndRelatedPages()
         Ui.Run(Sub()

@@ -1,8 +1,6 @@
 Imports System.IO
 Imports System.Net
-Imports System.Reflection
 Imports System.Text
-Imports System.Threading
 Imports Microsoft.Win32
 Imports looseleaf.My
 
@@ -29,7 +27,7 @@ Public Class PlacesUpdateTests
                    main = Start()
                    Assert.Equal(place, main.ToolStrip4.Items(count).Name)
                    'Mono では PerformClick で ToolStrip の ItemClicked が起きないので、クリックと同じく ItemClicked を起こします。
-                   GetType(ToolStrip).GetMethod("OnItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.ToolStrip4, {New ToolStripItemClickedEventArgs(main.ToolStrip4.Items(count))})
+                   Ui.Raise(main.ToolStrip4, "OnItemClicked", New ToolStripItemClickedEventArgs(main.ToolStrip4.Items(count)))
                    Assert.Contains(other, Items(main.ListBox1))
                    Ui.Close(main)
                End Sub)
@@ -119,10 +117,6 @@ Public Class PlacesUpdateTests
         Return Ui.Start(Pages.Page(NoteBook(), "頁", "本文"))
     End Function
 
-    Private Function Items(ByVal list As ListBox) As IEnumerable(Of String)
-        Return list.Items.Cast(Of Object).Select(Function(i) i.ToString())
-    End Function
-
     ''' <summary>Checks for an update by hand and keeps the message that it gives in said.</summary>
     Private Sub Check(ByVal main As looseleaf.メインウィンドウ, ByVal said As List(Of String))
         Dim count As Integer = said.Count + 1
@@ -130,16 +124,6 @@ Public Class PlacesUpdateTests
         main.NomalUpdateUser()
         Assert.True(Wait(Function() said.Count = count))
     End Sub
-
-    ''' <summary>Runs the message loop until done is true or the time is up; gives done.</summary>
-    Private Function Wait(ByVal done As Func(Of Boolean), Optional ByVal seconds As Double = 20) As Boolean
-        Dim limit As DateTime = DateTime.Now.AddSeconds(seconds)
-        While Not done() AndAlso DateTime.Now < limit
-            Application.DoEvents()
-            Thread.Sleep(20)
-        End While
-        Return done()
-    End Function
 
     ''' <summary>Starts the update server on a folder whose update.bin holds text, as the proxy.</summary>
     Private Function Serve(ByVal text As String) As Process

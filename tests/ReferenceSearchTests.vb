@@ -1,19 +1,9 @@
 Imports System.Drawing
 Imports System.IO
-Imports System.Threading
 
 ''' <summary>The reference pane and its menu, streaming, sync, search, web search, count and replace.</summary>
 Public Class ReferenceSearchTests
     Private Const Stream As String = "- ストリーミングモード"
-
-    ''' <summary>Runs the message loop until done, as the program's timers need.</summary>
-    Private Shared Sub Wait(ByVal done As Func(Of Boolean))
-        Dim limit As Date = Date.Now.AddSeconds(20)
-        Do Until done() OrElse Date.Now > limit
-            Application.DoEvents()
-            Thread.Sleep(10)
-        Loop
-    End Sub
 
     ''' <summary>Starts with page open and shows it in the reference pane, the word 京都 selected there.</summary>
     Private Shared Function WithPane(ByVal page As String) As looseleaf.メインウィンドウ
@@ -32,25 +22,6 @@ Public Class ReferenceSearchTests
             File.Copy(engine, search & Path.GetFileName(engine), True)
         Next
     End Sub
-
-    ''' <summary>Keeps the text of a message box and clicks its button (Mono's OK and Yes buttons carry no DialogResult).</summary>
-    Private Shared Sub Press(ByVal button As String, ByVal said As List(Of String))
-        Ui.Answer(Sub(window)
-                      said.Add(Ui.Message(window))
-                      window.Controls.OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
-                  End Sub)
-    End Sub
-
-    Private Shared Sub AnswerInput(ByVal text As String)
-        Ui.Answer(Sub(window)
-                      window.Controls.OfType(Of TextBox)().Single().Text = text
-                      CType(window.AcceptButton, Button).PerformClick()
-                  End Sub)
-    End Sub
-
-    Private Shared Function Items(ByVal list As ListBox) As String()
-        Return list.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray()
-    End Function
 
     <Fact>
     Public Sub ReferenceMenuEnablesWithASelectionCopiesAndListsTheEngines()
@@ -110,7 +81,7 @@ Public Class ReferenceSearchTests
                    Wait(Function() main.RichTextBox4.Text.Contains("大阪"))
                    Assert.Equal("計画" & Stream, main.Label4.Text)
                    Dim said As New List(Of String)
-                   Press("Yes", said)
+                   Ui.AnswerMessage(DialogResult.Yes, said)
                    holder.Close()
                    Wait(Function() main.TextBox1.Text = plan)
                    Assert.Equal("このページの、別のアプリケーションもしくは別のユーザーからの編集が終了しました。参照ペインを閉じてメインペインで開きますか?", said.Single())
@@ -163,7 +134,7 @@ Public Class ReferenceSearchTests
                    Dim main = WithPane(Page(NoteBook(), "旅行", "京都へ行く"))
                    main.ContextMenuStrip3.Show(main.RichTextBox4, Point.Empty)
                    Dim said As New List(Of String)
-                   Press("OK", said)
+                   Ui.AnswerMessage(DialogResult.OK, said)
                    main.ToolStripMenuItem7.DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text = "Wiktionary").PerformClick()
                    Assert.Contains("https://ja.wiktionary.org/wiki/Special:Search?search=%e4%ba%ac%e9%83%bd", said.Single())
                    Ui.Close(main)
@@ -175,7 +146,7 @@ Public Class ReferenceSearchTests
         Ui.Run(Sub()
                    Dim main = WithPane(Page(NoteBook(), "旅行", "京都へ行く"))
                    Dim said As New List(Of String)
-                   Press("OK", said)
+                   Ui.AnswerMessage(DialogResult.OK, said)
                    main.ToolStripMenuItem8.PerformClick()
                    Assert.Equal("選択された文字数は 2 文字です。", said.Single())
                    Ui.Close(main)
@@ -188,8 +159,8 @@ Public Class ReferenceSearchTests
                    Dim main = Ui.Start(Page(NoteBook(), "旅行", "京都と京都の間に東京都"))
                    main.RichTextBox1.Select(3, 2)
                    main.RichTextBox1.SelectionFont = New Font(main.RichTextBox1.SelectionFont, FontStyle.Bold)
-                   AnswerInput("京都")
-                   AnswerInput("大阪")
+                   Ui.AnswerInput("京都")
+                   Ui.AnswerInput("大阪")
                    main.ToolStripButton4.PerformClick()
                    Assert.Equal("大阪と大阪の間に東大阪", main.RichTextBox1.Text.Trim())
                    main.RichTextBox1.Select(3, 2)
@@ -202,16 +173,16 @@ Public Class ReferenceSearchTests
     Public Sub AnEmptySearchOrReplaceChangesNothing()
         Ui.Run(Sub()
                    Dim main = Ui.Start(Page(NoteBook(), "旅行", "京都へ行く"))
-                   Dim list As String() = Items(main.ListBox1)
+                   Dim list As List(Of String) = Items(main.ListBox1)
                    Assert.True(looseleaf.My.MyProject.Forms.検索文字.Panel1.Visible)
                    main.検索.PerformClick()
                    Wait(Function() Not main.Search.Enabled)
                    Assert.Equal(list, Items(main.ListBox1))
                    Assert.False(looseleaf.My.MyProject.Forms.検索文字.Panel1.Visible)
-                   AnswerInput("")
+                   Ui.AnswerInput("")
                    main.置換RToolStripMenuItem.PerformClick()
-                   AnswerInput("京都")
-                   AnswerInput("")
+                   Ui.AnswerInput("京都")
+                   Ui.AnswerInput("")
                    main.置換RToolStripMenuItem.PerformClick()
                    Assert.Equal("京都へ行く", main.RichTextBox1.Text.Trim())
                    Ui.Close(main)

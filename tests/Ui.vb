@@ -120,6 +120,26 @@ Friend Module Ui
         Return GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
     End Function
 
+    ''' <summary>Runs the message loop until done, as the program's timers and workers need.</summary>
+    Function Wait(ByVal done As Func(Of Boolean), Optional ByVal seconds As Double = 20) As Boolean
+        Dim limit As Date = Date.Now.AddSeconds(seconds)
+        Do Until done() OrElse Date.Now > limit
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+        Return done()
+    End Function
+
+    ''' <summary>Raises a control's event as the user's action does: Raise(box, "OnEnter", EventArgs.Empty).</summary>
+    Sub Raise(ByVal target As Object, ByVal name As String, ByVal e As EventArgs)
+        target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {e})
+    End Sub
+
+    ''' <summary>The rows of a list.</summary>
+    Function Items(ByVal list As ListBox) As List(Of String)
+        Return list.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToList()
+    End Function
+
     ''' <summary>Starts the main window as the program does, with page named on the command line.</summary>
     Function Start(Optional ByVal page As String = "") As looseleaf.メインウィンドウ
         ' A new program: the panels that the main window borrows from these went with the last one.
