@@ -437,7 +437,6 @@ Partial Public Class メインウィンドウ
         ToolStripComboBox1.ComboBox.DrawMode = DrawMode.OwnerDrawVariable
         ToolStripComboBox2.ComboBox.DrawMode = DrawMode.OwnerDrawFixed
         ToolStripComboBox1.ComboBox.DropDownWidth = 500
-        ToolStripTextBox1.TextBox.MinimumSize = New Size(50, 0) 'Mono はツールバーのテキストボックスの幅を 0 にします。
         ToolStripComboBox2.Items.Add("8")
         ToolStripComboBox2.Items.Add("9")
         ToolStripComboBox2.Items.Add("10")

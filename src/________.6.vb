@@ -11,6 +11,9 @@ Partial Public Class メインウィンドウ
 
     Private Sub メインウィンドウ_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         bootup()
+        'Mono はツールバーのテキストボックスの幅を 0 にするので、デザイナーの幅を最小の幅にします。
+        ToolStripTextBox1.TextBox.MinimumSize = New Size(50, 0)
+        検索ペイン.TextBox.MinimumSize = New Size(117, 0)
         'リボンのブックマーク ボタンには、ブックマーク メニューを表示します。
         ToolStripSplitButton2.DropDown = お気に入りメニュー.DropDown
         If filenamelong <> "" Then
