@@ -25,10 +25,6 @@ Public Class PageCommandTests
         End Using
     End Function
 
-    Private Shared Function Listed(ByVal list As ListBox) As IEnumerable(Of String)
-        Return list.Items.Cast(Of Object).Select(Function(i) i.ToString())
-    End Function
-
     <Fact>
     Public Sub NewPageAppearsInTheFolderAndOpens()
         Ui.Run(Sub()
@@ -40,7 +36,7 @@ Public Class PageCommandTests
                    Assert.Equal(created, main.TextBox1.Text)
                    Assert.Equal("", main.RichTextBox1.Text)
                    Assert.Equal("false", Element(created, "encode"))
-                   Assert.Contains(created, Listed(main.ListBox1))
+                   Assert.Contains(created, Ui.Items(main.ListBox1))
                    Ui.Close(main)
                End Sub)
     End Sub
@@ -223,8 +219,8 @@ Public Class PageCommandTests
                    Assert.False(File.Exists(plan))
                    Assert.Equal("", main.TextBox1.Text)
                    Assert.True(looseleaf.My.MyProject.Forms.notnote.Panel3.Visible)
-                   Assert.Contains(other, Listed(main.ListBox1))
-                   Assert.DoesNotContain(plan, Listed(main.ListBox1))
+                   Assert.Contains(other, Ui.Items(main.ListBox1))
+                   Assert.DoesNotContain(plan, Ui.Items(main.ListBox1))
                    main.ToolStripDropDownButton1.ShowDropDown()
                    Assert.False(main.上書き保存SToolStripButton.Enabled)
                    Assert.False(main.印刷PToolStripButton.Enabled)
