@@ -161,9 +161,13 @@ Partial Public Class メインウィンドウ
                     XML.notertf = RichTextBox1.Rtf
                     If elementscreate.Item(0).InnerText = "" Then
                         XML.createuser = regkey9.GetValue("RegisteredOwner")
+                    Else
+                        XML.createuser = elementscreate.Item(0).InnerText
                     End If
                     If elementsgroup.Item(0).InnerText = "" Then
                         XML.group = ""
+                    Else
+                        XML.group = elementsgroup.Item(0).InnerText
                     End If
                     XML.selection = RichTextBox1.SelectionStart
                     XML.notelength = RichTextBox1.TextLength
@@ -226,9 +230,13 @@ Partial Public Class メインウィンドウ
                             XML.notelength = RichTextBox1.TextLength
                             If elementscreate.Item(0).InnerText = "" Then
                                 XML.createuser = regkey9.GetValue("RegisteredOwner")
+                            Else
+                                XML.createuser = elementscreate.Item(0).InnerText
                             End If
                             If elementsgroup.Item(0).InnerText = "" Then
                                 XML.group = ""
+                            Else
+                                XML.group = elementsgroup.Item(0).InnerText
                             End If
                             Dim serializer As New System.Xml.Serialization.XmlSerializer( _
                                     GetType(xmlclass))
@@ -302,9 +310,13 @@ Partial Public Class メインウィンドウ
                             XML.notelength = RichTextBox1.TextLength
                             If elementscreate.Item(0).InnerText = "" Then
                                 XML.createuser = regkey9.GetValue("RegisteredOwner")
+                            Else
+                                XML.createuser = elementscreate.Item(0).InnerText
                             End If
                             If elementsgroup.Item(0).InnerText = "" Then
                                 XML.group = ""
+                            Else
+                                XML.group = elementsgroup.Item(0).InnerText
                             End If
                             Dim serializer As New System.Xml.Serialization.XmlSerializer( _
                                     GetType(xmlclass))

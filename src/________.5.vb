@@ -332,33 +332,32 @@ Partial Public Class メインウィンドウ
 
         If regkey.GetValue("openselect") = False Then
             RichTextBox1.SelectionStart = 0
-        Else
-            'XMLファイルを開く
-            Try
-                Dim xmlDoc As New XmlDocument '作成
-                xmlDoc.Load(TextBox1.Text)
-                Dim root As XmlElement = xmlDoc.DocumentElement
-
-                Dim nodeList As XmlNodeList = root.GetElementsByTagName("selection") '値取得
-
-                If nodeList.Count > 0 Then
-                    Dim nodeList2 As XmlNodeList = root.GetElementsByTagName("encode") '暗号化状態
-                    If nodeList2.Count = 0 Then
-                        このページを暗号化EToolStripMenuItem.Text = "このページを暗号化(&E)"
-                    Else
-                        If CType(nodeList2.Item(0).InnerText, Boolean) = True Then
-                            このページを暗号化EToolStripMenuItem.Text = "このページの暗号化を解除(&E)"
-                        Else
-                            このページを暗号化EToolStripMenuItem.Text = "このページを暗号化(&E)"
-                        End If
-                    End If
-
-                    RichTextBox1.SelectionStart = CInt(nodeList.Item(0).InnerText)
-                End If
-            Catch ex As Exception
-
-            End Try
         End If
+        'XMLファイルを開く
+        Try
+            Dim xmlDoc As New XmlDocument '作成
+            xmlDoc.Load(TextBox1.Text)
+            Dim root As XmlElement = xmlDoc.DocumentElement
+
+            Dim nodeList As XmlNodeList = root.GetElementsByTagName("selection") '値取得
+
+            If nodeList.Count > 0 Then
+                Dim nodeList2 As XmlNodeList = root.GetElementsByTagName("encode") '暗号化状態
+                If nodeList2.Count = 0 Then
+                    このページを暗号化EToolStripMenuItem.Text = "このページを暗号化(&E)"
+                Else
+                    If CType(nodeList2.Item(0).InnerText, Boolean) = True Then
+                        このページを暗号化EToolStripMenuItem.Text = "このページの暗号化を解除(&E)"
+                    Else
+                        このページを暗号化EToolStripMenuItem.Text = "このページを暗号化(&E)"
+                    End If
+                End If
+
+                If regkey.GetValue("openselect") <> False Then RichTextBox1.SelectionStart = CInt(nodeList.Item(0).InnerText)
+            End If
+        Catch ex As Exception
+
+        End Try
     End Sub
 
     Private Sub bootup()

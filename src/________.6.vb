@@ -90,7 +90,11 @@ Partial Public Class メインウィンドウ
 
         Try
             If ページを読む(path, RichTextBox1) = False Then
+                '取り消したときは、開いているページのパスワードに戻します。
+                Dim openpassword As String = 復号化.TextBox1.Text
+                復号化.TextBox1.Text = ""
                 If 復号化.ShowDialog(Me) <> System.Windows.Forms.DialogResult.OK Then
+                    復号化.TextBox1.Text = openpassword
                     filelock(TextBox1.Text)
                     Exit Sub
                 End If
@@ -185,13 +189,18 @@ Partial Public Class メインウィンドウ
         End If
     End Sub
 
+    Private renameasked As Boolean
+
     ''' <summary>
     ''' 開いているページの名前を変更します。name が空のときは新しい名前を尋ねます。
     ''' </summary>
     Public Sub 名前の変更(ByVal name As String)
-        If TextBox1.Text = "" Then Exit Sub
+        If TextBox1.Text = "" OrElse renameasked Then Exit Sub
         If name = "" Then
             name = InputBox(filenametempch, changename, Path.GetFileNameWithoutExtension(TextBox1.Text))
+            'リンクの 1 回のクリックは LinkClicked と MouseClick の両方から呼ぶので、そのクリックの間は二度尋ねません。
+            renameasked = True
+            BeginInvoke(New MethodInvoker(Sub() renameasked = False))
             If name = "" Then Exit Sub
         End If
         Dim newpath As String = Path.Combine(Path.GetDirectoryName(TextBox1.Text), name & Path.GetExtension(TextBox1.Text))

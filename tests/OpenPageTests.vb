@@ -78,4 +78,46 @@ Public Class OpenPageTests
                    Ui.Close(main)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub SaveFileKeepsThePagesCreator()
+        Ui.Run(Sub()
+                   Dim diary As String = Page(NoteBook(), "日記", "晴れ")
+                   Dim main = Ui.Start(diary)
+                   main.savefile()
+                   main.savefile()
+                   Ui.Close(main)
+                   Assert.Contains("<createuser>tester</createuser>", File.ReadAllText(diary))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ACancelledPasswordForAnotherPageLeavesTheOpenPageItsOwn()
+        Ui.Run(Sub()
+                   Dim book As String = NoteBook()
+                   Dim secret As String = Page(book, "秘密", "金庫の番号")
+                   Dim other As String = Page(book, "別の秘密", "鍵の場所")
+                   File.WriteAllText(other, File.ReadAllText(other).Replace("<encode>false</encode>", "<encode>true</encode>"))
+                   Dim main = Ui.Start(secret)
+                   Ui.AnswerDialog(Of looseleaf.復号化)(Sub(d) d.TextBox1.Text = "k9")
+                   main.ToolStripMenuItem14.PerformClick()
+                   Dim offered As String = Nothing
+                   Ui.Answer(Sub(window)
+                                 Dim password As TextBox = CType(window, looseleaf.復号化).TextBox1
+                                 offered = password.Text
+                                 password.Text = "zzz"
+                                 CType(window.CancelButton, Button).PerformClick()
+                             End Sub)
+                   main.ListBox1.SelectedItem = other
+                   Ui.Raise(main.ListBox1, "OnClick", EventArgs.Empty)
+                   Assert.Equal("", offered)
+                   Assert.Equal(secret, main.TextBox1.Text)
+                   main.savefile()
+                   Ui.Close(main)
+                   Ui.AnswerDialog(Of looseleaf.復号化)(Sub(d) d.TextBox1.Text = "k9")
+                   main = Ui.Start(secret)
+                   Assert.Equal("金庫の番号", main.RichTextBox1.Text.Trim())
+                   Ui.Close(main)
+               End Sub)
+    End Sub
 End Class

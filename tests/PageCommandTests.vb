@@ -1,7 +1,6 @@
 Imports System.IO
 Imports System.Threading
 Imports System.Xml
-Imports Microsoft.Win32
 
 ''' <summary>
 ''' The page commands of the Looseleaf menu (and the File menu that shares their handlers): new, open,
@@ -123,39 +122,32 @@ Public Class PageCommandTests
 
     <Fact>
     Public Sub EncryptedPageHidesItsTextOpensOnlyWithItsPasswordAndGoesBackToPlain()
-        Dim settings As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\DALDEZA\Shinkansen\Haruka")
-        settings.SetValue("openselect", "True")
-        Try
-            Ui.Run(Sub()
-                       Dim plan As String = Page(NoteBook(), "旅行", "京都へ行く")
-                       Dim main = Ui.Start(plan)
-                       Ui.AnswerDialog(Of looseleaf.復号化)(Sub(d) d.TextBox1.Text = "pw")
-                       main.ToolStripMenuItem14.PerformClick()
-                       Assert.Equal("true", Element(plan, "encode"))
-                       Assert.False(Element(plan, "notertf").StartsWith("{\rtf"))
-                       main.上書き保存SToolStripButton.ShowDropDown()
-                       Assert.Equal("このページの暗号化を解除(&E)", main.ToolStripMenuItem14.Text)
-                       main.上書き保存SToolStripButton.HideDropDown()
+        Ui.Run(Sub()
+                   Dim plan As String = Page(NoteBook(), "旅行", "京都へ行く")
+                   Dim main = Ui.Start(plan)
+                   Ui.AnswerDialog(Of looseleaf.復号化)(Sub(d) d.TextBox1.Text = "pw")
+                   main.ToolStripMenuItem14.PerformClick()
+                   Assert.Equal("true", Element(plan, "encode"))
+                   Assert.False(Element(plan, "notertf").StartsWith("{\rtf"))
+                   main.上書き保存SToolStripButton.ShowDropDown()
+                   Assert.Equal("このページの暗号化を解除(&E)", main.ToolStripMenuItem14.Text)
+                   main.上書き保存SToolStripButton.HideDropDown()
 
-                       Ui.AnswerFile(main.OpenFileDialog1, plan)
-                       Ui.AnswerDialog(Of looseleaf.復号化)(Sub(d) d.TextBox1.Text = "bad")
-                       Ui.AnswerMessage(DialogResult.OK)
-                       main.開くOToolStripButton.PerformClick()
-                       Assert.Equal("", main.TextBox1.Text)
-                       Ui.AnswerFile(main.OpenFileDialog1, plan)
-                       Ui.AnswerDialog(Of looseleaf.復号化)(Sub(d) d.TextBox1.Text = "pw")
-                       main.開くOToolStripButton.PerformClick()
-                       Assert.Equal("京都へ行く", main.RichTextBox1.Text.Trim())
+                   Ui.AnswerFile(main.OpenFileDialog1, plan)
+                   Ui.AnswerDialog(Of looseleaf.復号化)(Sub(d) d.TextBox1.Text = "bad")
+                   Ui.AnswerMessage(DialogResult.OK)
+                   main.開くOToolStripButton.PerformClick()
+                   Assert.Equal("", main.TextBox1.Text)
+                   Ui.AnswerFile(main.OpenFileDialog1, plan)
+                   Ui.AnswerDialog(Of looseleaf.復号化)(Sub(d) d.TextBox1.Text = "pw")
+                   main.開くOToolStripButton.PerformClick()
+                   Assert.Equal("京都へ行く", main.RichTextBox1.Text.Trim())
 
-                       main.ToolStripMenuItem14.PerformClick()
-                       Assert.Equal("false", Element(plan, "encode"))
-                       Assert.Equal("京都へ行く", TextOf(Element(plan, "notertf")))
-                       Ui.Close(main)
-                   End Sub)
-        Finally
-            settings.DeleteValue("openselect")
-            settings.Close()
-        End Try
+                   main.ToolStripMenuItem14.PerformClick()
+                   Assert.Equal("false", Element(plan, "encode"))
+                   Assert.Equal("京都へ行く", TextOf(Element(plan, "notertf")))
+                   Ui.Close(main)
+               End Sub)
     End Sub
 
     <Fact>
