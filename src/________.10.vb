@@ -27,6 +27,16 @@ Partial Public Class メインウィンドウ
     End Sub
 
     ''' <summary>
+    ''' フォルダの場所の矢印でサブフォルダの一覧を開きます。Mono は矢印の位置を項目の座標で、クリックをツールバーの座標で
+    ''' 比べるので、ツールバーの上端にない分割ボタンの矢印では開きません。
+    ''' </summary>
+    Private Sub ToolStripSplitButton1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ToolStripSplitButton1.MouseUp
+        If e.X > ToolStripSplitButton1.ButtonBounds.Right AndAlso Not ToolStripSplitButton1.DropDownButtonBounds.Contains(e.Location) Then
+            ToolStripSplitButton1.ShowDropDown()
+        End If
+    End Sub
+
+    ''' <summary>
     ''' ウィンドウの大きさか状態が変わって 1 秒そのままになったら、ペインを並べ直します。
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick

@@ -97,7 +97,7 @@ Partial Public Class メインウィンドウ
                     Dim rect As New RectangleF(e.Bounds.X + 2 _
                                              , e.Bounds.Y + 2 _
                                              , CType(Me.ListBox1.ClientRectangle.Width - 2, Single) _
-                                             , CType(e.Bounds.Y, Single))
+                                             , CType(e.Bounds.Height, Single))
                     sf.Alignment = StringAlignment.Center
                     e.Graphics.DrawString(str _
                                           , New Font(SystemInformation.MenuFont.FontFamily, 9, FontStyle.Regular) _
@@ -109,7 +109,7 @@ Partial Public Class メインウィンドウ
                     Dim rect As New RectangleF(e.Bounds.X + 2 _
                                              , e.Bounds.Y + 2 _
                                              , CType(Me.ListBox1.ClientRectangle.Width - 2, Single) _
-                                             , CType(e.Bounds.Y, Single))
+                                             , CType(e.Bounds.Height, Single))
                     sf.Alignment = StringAlignment.Center
                     e.Graphics.DrawString(str _
                                           , New Font(SystemInformation.MenuFont.FontFamily, 9, FontStyle.Regular) _
@@ -121,7 +121,7 @@ Partial Public Class メインウィンドウ
                     Dim rect As New RectangleF(e.Bounds.X + 2 _
                                              , e.Bounds.Y + 8 _
                                              , CType(Me.ListBox1.ClientRectangle.Width - 2, Single) _
-                                             , CType(e.Bounds.Y, Single))
+                                             , CType(e.Bounds.Height, Single))
                     sf.Alignment = StringAlignment.Center
                     e.Graphics.DrawString(str _
                                        , New Font(SystemInformation.MenuFont.FontFamily, 12, FontStyle.Regular) _
@@ -156,7 +156,7 @@ Partial Public Class メインウィンドウ
                     Dim rect As New RectangleF(e.Bounds.X + 2 _
                                              , e.Bounds.Y + 8 _
                                              , CType(Me.ListBox1.ClientRectangle.Width - 2, Single) _
-                                             , CType(e.Bounds.Y, Single))
+                                             , CType(e.Bounds.Height, Single))
                     sf.Alignment = StringAlignment.Center
                     e.Graphics.DrawString(str _
                                           , New Font(SystemInformation.MenuFont.FontFamily, 12, FontStyle.Regular) _
@@ -218,7 +218,7 @@ Partial Public Class メインウィンドウ
                     Dim rect As New RectangleF(e.Bounds.X + 48 _
                                               , e.Bounds.Y + 4 _
                                               , CType(Me.ListBox2.ClientRectangle.Width - 48, Single) _
-                                              , CType(e.Bounds.Y, Single))
+                                              , CType(e.Bounds.Height, Single))
                     sf.Alignment = StringAlignment.Near
                     e.Graphics.DrawString(str _
                                          , New Font(SystemInformation.MenuFont.FontFamily, 12, FontStyle.Regular) _
@@ -236,7 +236,7 @@ Partial Public Class メインウィンドウ
                     Dim rect As New RectangleF(e.Bounds.X + 2 _
                                              , e.Bounds.Y + 8 _
                                              , CType(Me.ListBox2.ClientRectangle.Width - 2, Single) _
-                                             , CType(e.Bounds.Y, Single))
+                                             , CType(e.Bounds.Height, Single))
                     sf.Alignment = StringAlignment.Center
                     e.Graphics.DrawString(str _
                                        , New Font(SystemInformation.MenuFont.FontFamily, 12, FontStyle.Regular) _
@@ -266,7 +266,7 @@ Partial Public Class メインウィンドウ
                     Dim rect As New RectangleF(e.Bounds.X + 48 _
                                               , e.Bounds.Y + 4 _
                                               , CType(Me.ListBox2.ClientRectangle.Width - 48, Single) _
-                                              , CType(e.Bounds.Y, Single))
+                                              , CType(e.Bounds.Height, Single))
                     sf.Alignment = StringAlignment.Near
                     e.Graphics.DrawString(str _
                                          , New Font(SystemInformation.MenuFont.FontFamily, 12, FontStyle.Regular) _
@@ -285,7 +285,7 @@ Partial Public Class メインウィンドウ
                     Dim rect As New RectangleF(e.Bounds.X + 2 _
                                              , e.Bounds.Y + 8 _
                                              , CType(Me.ListBox2.ClientRectangle.Width - 2, Single) _
-                                             , CType(e.Bounds.Y, Single))
+                                             , CType(e.Bounds.Height, Single))
                     sf.Alignment = StringAlignment.Center
                     e.Graphics.DrawString(str _
                                           , New Font(SystemInformation.MenuFont.FontFamily, 12, FontStyle.Regular) _

@@ -125,7 +125,7 @@ Partial Public Class メインウィンドウ
         folder = Directory.GetDirectories(e.ClickedItem.Name)
         Dim dir As String
         For Each dir In folder
-            Dim add1 As New ToolStripButton()
+            Dim add1 As New ToolStripMenuItem()
             add1.Text = Path.GetFileName(dir)
             add1.Name = dir
             add1.Image = My.Resources.foldericon
@@ -180,7 +180,7 @@ Partial Public Class メインウィンドウ
         folder = Directory.GetDirectories(Path.GetDirectoryName(TextBox4.Text))
         Dim dir As String
         For Each dir In folder
-            Dim add1 As New ToolStripButton()
+            Dim add1 As New ToolStripMenuItem()
             add1.Text = Path.GetFileName(dir)
             add1.Name = dir
             add1.Image = My.Resources.foldericon
@@ -428,7 +428,8 @@ Partial Public Class メインウィンドウ
     Private Sub Toolstrip4Context_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Toolstrip2Context.Opening
         Dim exit1 As Integer = 0
         For exit1 = 0 To ToolStrip4.Items.Count - 1
-            If ToolStrip4.Items(exit1).Selected = True Then
+            '右クリックした場所です。Mono は右クリックで Selected にしません。
+            If ToolStrip4.Items(exit1).Bounds.Contains(ToolStrip4.PointToClient(MousePosition)) Then
                 contexttemptoolstrip4item = ToolStrip4.Items(exit1)
                 開くOToolStripMenuItem.Enabled = True
                 このフォルダーをここから削除DToolStripMenuItem.Enabled = True

@@ -292,7 +292,7 @@ Partial Public Class メインウィンドウ
             Try
                 Dim folders() As String = System.IO.Directory.GetDirectories(System.IO.Path.GetDirectoryName(TextBox4.Text))
                 For Each ffi As String In folders
-                    Dim dir2 As New ToolStripButton
+                    Dim dir2 As New ToolStripMenuItem
                     dir2.Text = System.IO.Path.GetFileName(ffi)
                     dir2.Name = ffi
                     dir2.Image = My.Resources.foldericon

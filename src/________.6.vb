@@ -14,6 +14,8 @@ Partial Public Class メインウィンドウ
         'Mono はツールバーのテキストボックスの幅を 0 にするので、デザイナーの幅を最小の幅にします。
         ToolStripTextBox1.TextBox.MinimumSize = New Size(50, 0)
         検索ペイン.TextBox.MinimumSize = New Size(117, 0)
+        'Mono のドロップダウンはコンボボックスより狭くなるので、大きさの一覧をコンボボックスの幅にします。
+        ToolStripComboBox2.DropDownWidth = ToolStripComboBox2.Width
         'リボンのブックマーク ボタンには、ブックマーク メニューを表示します。
         ToolStripSplitButton2.DropDown = お気に入りメニュー.DropDown
         If filenamelong <> "" Then

@@ -15,6 +15,8 @@ Partial Public Class メインウィンドウ
 
     Private Sub やり直し_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles やり直し.Click, やり直しToolStripMenuItem.Click
         RichTextBox1.Redo()
+        'Mono の Redo は戻した文字を描き直さないので、ノートを描き直します。
+        RichTextBox1.Invalidate()
     End Sub
 
     Private Sub 切り取り_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 切り取り.Click, 切り取りToolStripMenuItem.Click, 切り取りUToolStripButton.Click
@@ -53,7 +55,12 @@ Partial Public Class メインウィンドウ
         If sender Is 斜体 Then style = FontStyle.Italic
         If sender Is 下線 Then style = FontStyle.Underline
         If sender Is 取り消し線 Then style = FontStyle.Strikeout
-        Dim add As Boolean = RichTextBox1.SelectionFont Is Nothing OrElse (RichTextBox1.SelectionFont.Style And style) = 0
+        'Mono は書式の違う文字にまたがる選択の SelectionFont を Nothing にするので、一文字ずつ見て、すべてがその書式のときに外します。
+        Dim add As Boolean = False
+        書式の変更(Function(font)
+                   add = add OrElse (font.Style And style) = 0
+                   Return font
+               End Function)
         書式の変更(Function(font) New Font(font, If(add, font.Style Or style, font.Style And Not style)))
     End Sub
 
@@ -84,6 +91,19 @@ Partial Public Class メインウィンドウ
 
     Private Sub マーカー_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles マーカー.Click
         RichTextBox1.SelectionBackColor = If(RichTextBox1.SelectionBackColor = Color.Yellow, RichTextBox1.BackColor, Color.Yellow)
+    End Sub
+
+    ''' <summary>
+    ''' 書体の一覧と大きさの一覧で選んだものを、選択された文字に設定します。
+    ''' </summary>
+    Private Sub ToolStripComboBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripComboBox1.SelectedIndexChanged, ToolStripComboBox2.SelectedIndexChanged
+        Dim picked As String = CStr(CType(sender, ToolStripComboBox).SelectedItem)
+        If picked Is Nothing Then Exit Sub
+        If sender Is ToolStripComboBox1 Then
+            書式の変更(Function(font) New Font(picked, font.Size, font.Style))
+        Else
+            書式の変更(Function(font) New Font(font.FontFamily, CSng(picked), font.Style))
+        End If
     End Sub
 
     Private Sub ToolStripComboBox2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ToolStripComboBox2.KeyDown

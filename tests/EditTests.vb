@@ -51,6 +51,23 @@ Public Class EditTests
     End Sub
 
     <Fact>
+    Public Sub TheKeysCopyCutAndPasteJapanese()
+        Ui.Run(Sub()
+                   Dim main = Open("日本語 と 英語")
+                   Ui.Activate(main)
+                   main.RichTextBox1.Focus()
+                   Pick(main, "英語")
+                   SendKeys.SendWait("^c")
+                   Pick(main, "日本語")
+                   SendKeys.SendWait("^x")
+                   main.RichTextBox1.Select(main.RichTextBox1.TextLength, 0)
+                   SendKeys.SendWait("^v")
+                   Assert.Equal(" と 英語日本語", main.RichTextBox1.Text.Trim(ControlChars.Lf))
+                   Ui.Close(main)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub EditMenuShowsWhatCanBeDoneNowAndSelectsAndDeletes()
         Ui.Run(Sub()
                    Dim main = Open("消す文")
@@ -94,6 +111,38 @@ Public Class EditTests
                    Assert.Equal(FontStyle.Strikeout, main.RichTextBox1.SelectionFont.Style)
                    Pick(main, "普通")
                    Assert.Equal(FontStyle.Regular, main.RichTextBox1.SelectionFont.Style)
+                   Ui.Close(main)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ASecondClickTakesTheStyleOff()
+        Ui.Run(Sub()
+                   Dim main = Open("太い 文字")
+                   Pick(main, "太い")
+                   main.太字.PerformClick()
+                   main.太字.PerformClick()
+                   Reopen(main)
+                   Pick(main, "太い")
+                   Assert.Equal(FontStyle.Regular, main.RichTextBox1.SelectionFont.Style)
+                   Ui.Close(main)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub APickedFontAndSizeAreKeptInThePage()
+        Ui.Run(Sub()
+                   Dim main = Open("明朝 大きい")
+                   Dim face As String = main.ToolStripComboBox1.Items.Cast(Of String).First(Function(name) name <> main.RichTextBox1.Font.Name)
+                   Pick(main, "明朝")
+                   main.ToolStripComboBox1.SelectedItem = face
+                   Pick(main, "大きい")
+                   main.ToolStripComboBox2.SelectedItem = "24"
+                   Reopen(main)
+                   Pick(main, "明朝")
+                   Assert.Equal(face, main.RichTextBox1.SelectionFont.Name)
+                   Pick(main, "大きい")
+                   Assert.Equal(24, main.RichTextBox1.SelectionFont.Size)
                    Ui.Close(main)
                End Sub)
     End Sub

@@ -1,6 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 Imports System.Runtime.ExceptionServices
+Imports System.Runtime.InteropServices
 Imports System.Threading
 
 ''' <summary>
@@ -133,6 +134,16 @@ Friend Module Ui
     ''' <summary>Raises a control's event as the user's action does: Raise(box, "OnEnter", EventArgs.Empty).</summary>
     Sub Raise(ByVal target As Object, ByVal name As String, ByVal e As EventArgs)
         target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {e})
+    End Sub
+
+    <DllImport("libX11")>
+    Private Function XSetInputFocus(ByVal display As IntPtr, ByVal window As IntPtr, ByVal revertTo As Integer, ByVal time As IntPtr) As Integer
+    End Function
+
+    ''' <summary>Gives a window the keyboard, as a window manager does: Xvfb has none, and SendKeys types into the active window.</summary>
+    Sub Activate(ByVal window As Form)
+        Dim display As Object = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("DisplayHandle", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        XSetInputFocus(CType(display, IntPtr), window.Handle, 1, IntPtr.Zero)
     End Sub
 
     ''' <summary>The rows of a list.</summary>

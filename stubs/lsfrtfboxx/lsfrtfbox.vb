@@ -128,6 +128,21 @@ Public Class lsfrtfbox
         End If
     End Sub
 
+    ' Mono's keys Ctrl+C, Ctrl+X and Ctrl+V call Mono's own Copy, Cut and Paste: these call the ones above.
+    Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+        If e.KeyData = (Keys.Control Or Keys.C) Then
+            Copy()
+        ElseIf e.KeyData = (Keys.Control Or Keys.X) AndAlso Not [ReadOnly] Then
+            Cut()
+        ElseIf e.KeyData = (Keys.Control Or Keys.V) AndAlso Not [ReadOnly] Then
+            Paste()
+        Else
+            MyBase.OnKeyDown(e)
+            Exit Sub
+        End If
+        e.Handled = True
+    End Sub
+
     ' Mono's RichTextBox leaves SelectionIndent and SelectionRightIndent empty, but its lines
     ' (System.Windows.Forms.Line) hold indent, hanging_indent and right_indent in pixels and its
     ' layout draws them: these two set and read them on the lines of the selected paragraphs.
