@@ -213,6 +213,9 @@ Partial Public Class メインウィンドウ
             File.Move(TextBox1.Text, newpath)
         Catch ex As Exception
             MessageBox.Show(ex.Message, HarukaName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            'メッセージボックスの間に上の取り消しが済んだので、このクリックの終わりまでもう一度尋ねないようにします。
+            renameasked = True
+            BeginInvoke(New MethodInvoker(Sub() renameasked = False))
             filelock(TextBox1.Text)
             Exit Sub
         End Try

@@ -15,8 +15,6 @@ Partial Public Class メインウィンドウ
 
     Private Sub やり直し_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles やり直し.Click, やり直しToolStripMenuItem.Click
         RichTextBox1.Redo()
-        'Mono の Redo は戻した文字を描き直さないので、ノートを描き直します。
-        RichTextBox1.Invalidate()
     End Sub
 
     Private Sub 切り取り_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 切り取り.Click, 切り取りToolStripMenuItem.Click, 切り取りUToolStripButton.Click

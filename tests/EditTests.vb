@@ -20,15 +20,20 @@ Public Class EditTests
     End Sub
 
     <Fact>
-    Public Sub UndoAndRedoReverseAndRepeatTyping()
+    Public Sub UndoAndRedoReverseAndRepeatTypingWithALineBreak()
         Ui.Run(Sub()
-                   Dim main = Open("書き")
-                   main.RichTextBox1.Select(2, 0)
-                   main.RichTextBox1.SelectedText = "込み"
+                   Dim main = Open("Delta line")
+                   Ui.Activate(main)
+                   main.RichTextBox1.Focus()
+                   Dim before As String = main.RichTextBox1.Text
+                   main.RichTextBox1.Select(before.IndexOf("line") + 4, 0)
+                   SendKeys.SendWait("abc{ENTER}def")
+                   Dim typed As String = main.RichTextBox1.Text
+                   Assert.Equal(before.Replace("line", "lineabc" & vbLf & "def"), typed)
                    main.元に戻す.PerformClick()
-                   Assert.Equal("書き", main.RichTextBox1.Text.Trim())
+                   Assert.Equal(before, main.RichTextBox1.Text)
                    main.やり直しToolStripMenuItem.PerformClick()
-                   Assert.Equal("書き込み", main.RichTextBox1.Text.Trim())
+                   Assert.Equal(typed, main.RichTextBox1.Text)
                    Ui.Close(main)
                End Sub)
     End Sub

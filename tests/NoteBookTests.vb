@@ -45,6 +45,27 @@ Public Class NoteBookTests
     End Sub
 
     <Fact>
+    Public Sub ARefusedRenameSaysWhyAndAsksOnceAClick()
+        Ui.Run(Sub()
+                   Dim book As String = NoteBook()
+                   Page(book, "echo", "Echo line")
+                   Dim main = Ui.Start(Page(book, "delta", "Delta line"))
+                   Dim said As New List(Of String)
+                   Ui.AnswerInput("echo")
+                   Ui.AnswerMessage(DialogResult.OK, said)
+                   Ui.Answer(Sub(window)
+                                 said.Add("asked again")
+                                 window.Close()
+                             End Sub)
+                   Ui.Raise(main.LinkLabel1, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(main.LinkLabel1.Links(0)))
+                   Ui.Raise(main.LinkLabel1, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                   Assert.Contains("already exists", Assert.Single(said))
+                   Assert.Equal(Path.Combine(book, "delta.hrk"), main.TextBox1.Text)
+                   Ui.Close(main)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TheSettingsRightPutsTheExplorerPaneOnTheLeft()
         Ui.Run(Sub()
                    Dim main = Ui.Start(Page(NoteBook(), "旅行", "京都へ行く"))

@@ -128,10 +128,93 @@ Public Class lsfrtfbox
         End If
     End Sub
 
-    ' Mono's keys Ctrl+C, Ctrl+X and Ctrl+V call Mono's own Copy, Cut and Paste: these call the ones above.
+    ' Mono's undo list loses line breaks and runs typing at different places into one, so its Undo and
+    ' Redo put text into the note that nobody typed: the box keeps its own list of the changes of its text.
+    ''' <summary>One change of the text: at Start, Removed gave way to Added.</summary>
+    Private Class Change
+        Public Start As Integer
+        Public Removed, Added As String
+    End Class
+
+    Private ReadOnly undoList As New Stack(Of Change)
+    Private ReadOnly redoList As New Stack(Of Change)
+    Private shown As String = ""
+    Private undoing As Boolean
+
+    Public Shadows ReadOnly Property CanUndo As Boolean
+        Get
+            Return undoList.Count > 0
+        End Get
+    End Property
+
+    Public Shadows ReadOnly Property CanRedo As Boolean
+        Get
+            Return redoList.Count > 0
+        End Get
+    End Property
+
+    Public Shadows Sub ClearUndo()
+        MyBase.ClearUndo()
+        undoList.Clear()
+        redoList.Clear()
+        shown = Text
+    End Sub
+
+    Public Shadows Sub Undo()
+        Revert(undoList, redoList, False)
+    End Sub
+
+    Public Shadows Sub Redo()
+        Revert(redoList, undoList, True)
+    End Sub
+
+    ''' <summary>Takes the last change of one list back (or again, for redo) and puts it on the other.</summary>
+    Private Sub Revert(ByVal from As Stack(Of Change), ByVal into As Stack(Of Change), ByVal again As Boolean)
+        If from.Count = 0 Then Exit Sub
+        Dim change As Change = from.Pop()
+        into.Push(change)
+        undoing = True
+        [Select](change.Start, If(again, change.Removed, change.Added).Length)
+        SelectedText = If(again, change.Added, change.Removed)
+        undoing = False
+    End Sub
+
+    ''' <summary>Keeps each change of the text: what differs between the text before and now, up to the caret,
+    ''' which stands after what was put in. Typing goes on the change that it follows.</summary>
+    Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+        Dim now As String = Text
+        If Not undoing AndAlso now <> shown Then
+            Dim same As Integer = 0
+            While same < shown.Length AndAlso same < now.Length - SelectionStart AndAlso shown(shown.Length - 1 - same) = now(now.Length - 1 - same)
+                same += 1
+            End While
+            Dim first As Integer = 0
+            While first < shown.Length - same AndAlso first < now.Length - same AndAlso shown(first) = now(first)
+                first += 1
+            End While
+            Dim change As New Change With {.Start = first, .Removed = shown.Substring(first, shown.Length - first - same), .Added = now.Substring(first, now.Length - first - same)}
+            Dim last As Change = If(undoList.Count > 0, undoList.Peek(), Nothing)
+            If last IsNot Nothing AndAlso redoList.Count = 0 AndAlso change.Removed = "" AndAlso change.Added.Length = 1 AndAlso
+               last.Removed = "" AndAlso last.Start + last.Added.Length = first Then
+                last.Added &= change.Added
+            Else
+                undoList.Push(change)
+            End If
+            redoList.Clear()
+        End If
+        shown = now
+        MyBase.OnTextChanged(e)
+    End Sub
+
+    ' Mono's keys Ctrl+C, Ctrl+X and Ctrl+V call Mono's own Copy, Cut and Paste, and Ctrl+Z and Ctrl+Y
+    ' Mono's Undo and Redo: these call the ones above.
     Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
         If e.KeyData = (Keys.Control Or Keys.C) Then
             Copy()
+        ElseIf e.KeyData = (Keys.Control Or Keys.Z) AndAlso Not [ReadOnly] Then
+            Undo()
+        ElseIf e.KeyData = (Keys.Control Or Keys.Y) AndAlso Not [ReadOnly] Then
+            Redo()
         ElseIf e.KeyData = (Keys.Control Or Keys.X) AndAlso Not [ReadOnly] Then
             Cut()
         ElseIf e.KeyData = (Keys.Control Or Keys.V) AndAlso Not [ReadOnly] Then
