@@ -29,6 +29,7 @@ Public Class lsfrtfbox
             Rtf = File.ReadAllText(path, Encoding.GetEncoding(28591))
         Else
             MyBase.LoadFile(path, fileType)
+            ClearUndo()
         End If
     End Sub
 
@@ -151,6 +152,17 @@ Public Class lsfrtfbox
         Get
             Return redoList.Count > 0
         End Get
+    End Property
+
+    ' As on Windows, setting or loading the whole text (Clear, a plain text page) empties the undo list.
+    Public Overrides Property Text As String
+        Get
+            Return MyBase.Text
+        End Get
+        Set(ByVal value As String)
+            MyBase.Text = value
+            ClearUndo()
+        End Set
     End Property
 
     Public Shadows Sub ClearUndo()
