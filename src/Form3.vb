@@ -28,10 +28,12 @@ Partial Public Class メインウィンドウ
             TextBox1.Text = ""
             SaveFileDialog1.FileName = namea.Replace(" - " & HarukaName & savenow, "")
             Dim tempFileName = Path.GetTempFileName
+            File.Delete(tempFileName)
             tempFileName = tempFileName.ToString() _
                     .Replace(".tmp", ".hrk")
             SaveFileDialog1.Filter = "Daldeza Looseleafノート|*.hrk|Haruka 2006形式メモ|*.hrk"
-            If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK And SaveFileDialog1.FileName.Length And SaveFileDialog1.FilterIndex = 1 Then
+            Dim saveresult = SaveFileDialog1.ShowDialog
+            If saveresult = Windows.Forms.DialogResult.OK And SaveFileDialog1.FileName.Length And SaveFileDialog1.FilterIndex = 1 Then
                 Try
                     Dim filename = SaveFileDialog1.FileName
                     Dim xml As New xmlclass
@@ -55,7 +57,7 @@ Partial Public Class メインウィンドウ
                         MessageBoxButtons.OK, _
                         MessageBoxIcon.Error)
                 End Try
-            ElseIf SaveFileDialog1.FilterIndex = 2 Then
+            ElseIf saveresult = Windows.Forms.DialogResult.OK And SaveFileDialog1.FilterIndex = 2 Then
                 Try
                     Dim filename = SaveFileDialog1.FileName
                     RichTextBox1.SaveFile(tempFileName, RichTextBoxStreamType.RichText)
@@ -74,6 +76,7 @@ Partial Public Class メインウィンドウ
         ElseIf result = DialogResult.Retry Then
             savefile()
         ElseIf result = DialogResult.Ignore Then
+            filelock(TextBox1.Text)
         End If
         Timer3.Enabled = True
     End Sub
@@ -96,6 +99,7 @@ Partial Public Class メインウィンドウ
         Try
             attr = File.GetAttributes(TextBox1.Text)
             If (attr And FileAttributes.ReadOnly) = FileAttributes.ReadOnly Then
+                filelock(TextBox1.Text)
                 Timer3.Enabled = True
                 Exit Sub
             End If
@@ -126,7 +130,7 @@ Partial Public Class メインウィンドウ
                     HarukaNamewithcodename)
             System.IO.File.Delete(Path.GetDirectoryName(TextBox1.Text) + "\~$" _
                 + Path.GetFileNameWithoutExtension(TextBox1.Text) + ".hrktmp")
-        Catch ex As System.IO.IOException
+        Catch ex As Exception When TypeOf ex Is System.IO.IOException OrElse TypeOf ex Is UnauthorizedAccessException
             savefileioexmsg()
             Me.Text = nametimer
             Exit Sub
@@ -134,12 +138,14 @@ Partial Public Class メインウィンドウ
 
         If TextBox1.Text.ToLower.EndsWith(".hrk") = False Then
             If MessageBox.Show(savenothrk, HarukaName, MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.No Then
+                filelock(TextBox1.Text)
                 Timer3.Enabled = True
                 Me.Text = nametimer
                 Exit Sub
             End If
         End If
         Dim tempFileName = Path.GetTempFileName
+        File.Delete(tempFileName)
         tempFileName = tempFileName.ToString() _
             .Replace(".tmp", ".hrk")
         Dim filenamea As String
@@ -159,12 +165,12 @@ Partial Public Class メインウィンドウ
                 If elements.Count = 0 Then
                     XML.encode = False
                     XML.notertf = RichTextBox1.Rtf
-                    If elementscreate.Item(0).InnerText = "" Then
+                    If elementscreate.Count = 0 OrElse elementscreate.Item(0).InnerText = "" Then
                         XML.createuser = regkey9.GetValue("RegisteredOwner")
                     Else
                         XML.createuser = elementscreate.Item(0).InnerText
                     End If
-                    If elementsgroup.Item(0).InnerText = "" Then
+                    If elementsgroup.Count = 0 OrElse elementsgroup.Item(0).InnerText = "" Then
                         XML.group = ""
                     Else
                         XML.group = elementsgroup.Item(0).InnerText

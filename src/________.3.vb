@@ -129,7 +129,7 @@ Partial Public Class メインウィンドウ
                                        , rect _
                                        , sf)
                 Else
-                    ListBox1.Items.Remove(ListBox1.Items.Count)
+                    ListBox1.Items.RemoveAt(e.Index)
                 End If
 
             Else
@@ -164,7 +164,7 @@ Partial Public Class メインウィンドウ
                                           , rect _
                                           , sf)
                 Else
-                    ListBox1.Items.Remove(ListBox1.Items.Count)
+                    ListBox1.Items.RemoveAt(e.Index)
                 End If
 
             End If
@@ -244,7 +244,7 @@ Partial Public Class メインウィンドウ
                                        , rect _
                                        , sf)
                 Else
-                    ListBox2.Items.Remove(ListBox2.Items.Count)
+                    ListBox2.Items.RemoveAt(e.Index)
                 End If
 
             Else
@@ -299,7 +299,7 @@ Partial Public Class メインウィンドウ
                                           , e.Bounds _
                                           , sf)
                 Else
-                    ListBox2.Items.Remove(ListBox2.Items.Count)
+                    ListBox2.Items.RemoveAt(e.Index)
                 End If
 
             End If

@@ -58,7 +58,7 @@ Partial Public Class メインウィンドウ
                 End If
             End Try
         Catch ex As Exception
-
+            e.Result = ""
             MessageBox.Show("バージョンIDが記録されていないため、自動更新のチェックが行えませんでした。" & HarukaName & "を再インストールする必要がある可能性があります。", _
                             "" & HarukaName & "", _
                             MessageBoxButtons.OK, _
@@ -110,14 +110,16 @@ Partial Public Class メインウィンドウ
                     End If
                     RichTextBox2.Clear()
                     Exit While
-                Catch ex As Exception
+                Catch ex As IOException When Directory.Exists(e.ClickedItem.Name)
                     Thread.Sleep(100)
                     Application.DoEvents()
                 End Try
             End While
             TextBox3.Text = Directory.GetFiles(e.ClickedItem.Name, "*.hrk").Length
         Catch ex As Exception
-
+            'なくなったフォルダーや読めないフォルダーは、待っても開けません。
+            MessageBox.Show(diropenalart, HarukaName)
+            Exit Sub
         End Try
         '新たに、ファイリングしていたツールバーを書き換えます。
         ToolStripSplitButton1.DropDownItems.Clear()
@@ -165,14 +167,16 @@ Partial Public Class メインウィンドウ
                     End If
                     RichTextBox2.Clear()
                     Exit While
-                Catch ex As Exception
+                Catch ex As Exception When Path.GetDirectoryName(TextBox4.Text) <> Path.GetPathRoot(TextBox4.Text)
                     Thread.Sleep(100)
                     Application.DoEvents()
                 End Try
             End While
             TextBox3.Text = Directory.GetFiles(Path.GetDirectoryName(TextBox4.Text), "*.hrk").Length
         Catch ex As Exception
-
+            '読めるフォルダーが一番上まで一つもないときは、開けません。
+            MessageBox.Show(diropenalart, HarukaName)
+            Exit Sub
         End Try
         '新たに、ファイリングしていたツールバーを書き換えます。
         ToolStripSplitButton1.DropDownItems.Clear()
@@ -227,6 +231,7 @@ Partial Public Class メインウィンドウ
                     savefile()
                     Dim regkey As Microsoft.Win32.RegistryKey = Registry.CurrentUser.OpenSubKey("Software\DALDEZA\Shinkansen\Haruka", True)
                     regkey.SetValue("opennote", TextBox1.Text)
+                    regkey.Close()
                     timer3count = 0
                 Else
                     timer3count = 0

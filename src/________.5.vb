@@ -30,6 +30,7 @@ Partial Public Class メインウィンドウ
             Else
                 RichTextBox1.Controls.Add(notnote.Panel3)
             End If
+            rk.Close()
             notnote.Panel3.Show()
             notnote.Panel3.UseWaitCursor = False
             RichTextBox1.Modified = False
@@ -52,6 +53,7 @@ Partial Public Class メインウィンドウ
         Try
             Dim regkey As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\DALDEZA\Help Center", False)
             Dim installpath As Object = regkey.GetValue("Path")
+            regkey.Close()
             Process.Start(installpath & "\help center.exe ", "-haruka07")
         Catch ex As Exception
             Dim storedir As String = Path.GetDirectoryName(Application.StartupPath)
@@ -111,11 +113,11 @@ Partial Public Class メインウィンドウ
         Me.Text &= " (HTMLに変換中です...)"
         RichTextBox2.Rtf = RichTextBox1.Rtf
 
-        Dim i As Object = RichTextBox2.TextLength
+        Dim i As Object = 0
         Do
-            RichTextBox2.Select(i, 0)
+            RichTextBox2.Select(i, 1)
             If RichTextBox2.SelectedText = Chr(32) Then
-                RichTextBox2.SelectedText.Replace(Chr(32), "&nbsp;")
+                RichTextBox2.SelectedText = ChrW(160) '書き出すときに &#160; になります。
             End If
             Application.DoEvents()
             i += 1
@@ -127,7 +129,7 @@ Partial Public Class メインウィンドウ
 
         Dim strTarget As String
         Dim strFontName As String
-        Dim intFontSize As Short
+        Dim intFontSize As Single
         Dim strFontColor As String
         Dim i_s As Long
         Dim i_e As Long
@@ -143,7 +145,7 @@ Partial Public Class メインウィンドウ
 
 
         RichTextBox2.Select(0, 1)
-        htmlt = "<html><meta name=GENERATOR content=" & HarukaName & "><title>" & Label1.Text & "</title><body><span style=font-family:" & Me.Label1.Font.FontFamily.Name & ";font-size:" & Me.Label1.Font.Size & "pt;>" & Me.Label1.Text & "</span><br>"
+        htmlt = "<html><meta name=GENERATOR content=" & HarukaName & "><title>" & HtmlEncode(Label1.Text) & "</title><body><span style=font-family:" & Me.Label1.Font.FontFamily.Name & ";font-size:" & Me.Label1.Font.Size & "pt;>" & HtmlEncode(Me.Label1.Text) & "</span><br>"
 
 
         fontbold = RichTextBox2.SelectionFont.Bold
@@ -161,7 +163,7 @@ Partial Public Class メインウィンドウ
             htmlt &= "<i>"
         End If
 
-        htmlt &= RichTextBox2.Text.Substring(0, 1)
+        htmlt &= HtmlEncode(RichTextBox2.Text.Substring(0, 1))
 
         i2_s = 0
         For i2 = 2 To RichTextBox2.Text.Length
@@ -206,7 +208,7 @@ Partial Public Class メインウィンドウ
                 End If
             End If
 
-            htmlt &= Mid(RichTextBox2.Text, i2, 1)
+            htmlt &= HtmlEncode(Mid(RichTextBox2.Text, i2, 1))
             strFontColor = RichTextBox2.SelectionColor.ToKnownColor()
             fontbold = RichTextBox2.SelectionFont.Bold
             fontitalic = RichTextBox2.SelectionFont.Italic
@@ -216,10 +218,10 @@ Partial Public Class メインウィンドウ
             i2_s = i2_s + 1
         Next
         If (fontbold = True) Then
-            htmlt &= ""
+            htmlt &= "</b>"
         End If
         If (fontitalic = True) Then
-            htmlt &= ""
+            htmlt &= "</i>"
         End If
         htmlt &= "</span></body></html>"
 
@@ -358,6 +360,7 @@ Partial Public Class メインウィンドウ
         Catch ex As Exception
 
         End Try
+        regkey.Close()
     End Sub
 
     Private Sub bootup()

@@ -280,7 +280,7 @@ Partial Public Class メインウィンドウ
     ''' patha is marshalled as an ANSI string because Declare has no character set keyword, so the
     ''' value passed in type must be the shell flag that says the data is an ANSI path.
     ''' </summary>
-    Public Declare Sub SHAddToRecentDocs Lib "shell32" Alias "SHAddToRecentDocs" (ByVal [type] As Long, ByVal patha As String)
+    Public Declare Sub SHAddToRecentDocs Lib "shell32" Alias "SHAddToRecentDocs" (ByVal [type] As Integer, ByVal patha As String)
 
 
 End Class

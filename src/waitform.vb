@@ -65,6 +65,7 @@ Public Class WaitForm
       ' exception from starting it, such as a missing file or a refused elevation prompt, reports
       ' failure.
       p.WaitForExit()
+      p.Dispose()
 
       Me.Opacity = 0
       '成功したらスプラッシュスクリーンにのみ結果を通知してから終了

@@ -35,6 +35,7 @@ Public Class Windows7Jump
     Try
       mainJumpList = JumpList.CreateJumpList()
     Catch ex As Exception
+      Exit Sub
     End Try
     mainJumpList.Refresh()
     mainJumpList.ClearAllUserTasks()

@@ -88,6 +88,37 @@ Public Class OpenPageTests
                    main.savefile()
                    Ui.Close(main)
                    Assert.Contains("<createuser>tester</createuser>", File.ReadAllText(diary))
+                   '作成者もグループも暗号化の有無も持たないページには、このコンピューターの所有者を書きます。
+                   Dim bare As New Xml.XmlDocument
+                   bare.Load(diary)
+                   For Each name As String In {"encode", "createuser", "group"}
+                       bare.DocumentElement.RemoveChild(bare.DocumentElement.Item(name))
+                   Next
+                   bare.Save(diary)
+                   main = Ui.Start(diary)
+                   main.savefile()
+                   Ui.Close(main)
+                   Assert.Contains("<createuser>" & CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows NT\CurrentVersion").GetValue("RegisteredOwner")) & "<", File.ReadAllText(diary))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ASaveThatCannotWriteAsksAndACancelledNewPlaceWritesNothing()
+        Ui.Run(Sub()
+                   Dim book As String = NoteBook()
+                   Dim diary As String = Page(book, "日記", "晴れ")
+                   Dim main = Ui.Start(diary)
+                   '書き込みを確かめるファイルの名前がフォルダーなので、書けません (root には読み取り専用のフォルダーも書けます)。
+                   Directory.CreateDirectory(Path.Combine(book, "~$日記.hrktmp"))
+                   Dim said As New List(Of String)
+                   Ui.AnswerMessage(DialogResult.Abort, said)
+                   Ui.AnswerFile(main.SaveFileDialog1, Nothing, 2)
+                   main.savefile()
+                   Assert.Single(said)
+                   Assert.StartsWith("ページの保存先にアクセスできません。", said(0))
+                   Assert.Equal("", main.TextBox1.Text)
+                   Assert.False(File.Exists("日記"))
+                   Ui.Close(main)
                End Sub)
     End Sub
 

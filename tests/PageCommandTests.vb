@@ -92,6 +92,9 @@ Public Class PageCommandTests
                    Assert.Contains("京都へ行く", File.ReadAllText(copy(3, "コピー.html")))
                    Assert.Equal("京都へ行く", File.ReadAllText(copy(4, "コピー.txt")))
                    Assert.Equal("京都へ行く", TextOf(Element(copy(5, "すべて"), "notertf")))
+                   '記号は文字として書きます。
+                   main.RichTextBox1.Text = "a<b>&c"
+                   Assert.Contains(">a&lt;b&gt;&amp;c</span>", File.ReadAllText(copy(3, "記号.html")))
                    Ui.Close(main)
                End Sub)
     End Sub

@@ -39,10 +39,23 @@ Public Class PlacesUpdateTests
                    Dim book As String = NoteBook()
                    Dim top As String = Pages.Page(book, "上", "a")
                    Dim page As String = Pages.Page(Directory.CreateDirectory(Path.Combine(book, "下")).FullName, "頁", "b")
+                   Dim gone As String = Directory.CreateDirectory(Path.Combine(book, "消")).FullName
                    Dim main = Ui.Start(page)
                    main.ToolStripButton26.PerformClick()
                    Assert.Contains(top, Items(main.ListBox1))
                    Assert.DoesNotContain(page, Items(main.ListBox1))
+                   'もうないフォルダーは、開けないと言います (待ち続けるなら、10 秒後にフォルダーを作り直して終わらせます)。
+                   Directory.Delete(gone)
+                   Dim folders As ToolStripItemCollection = main.ToolStripSplitButton1.DropDownItems
+                   Dim said As New List(Of String)
+                   Ui.AnswerMessage(DialogResult.OK, said)
+                   Using back As New Threading.Timer(Sub(state) Directory.CreateDirectory(gone), Nothing, 10000, -1)
+                       Ui.Raise(main.ToolStripSplitButton1, "OnDropDownItemClicked", New ToolStripItemClickedEventArgs(folders(gone)))
+                   End Using
+                   Assert.Equal({main.diropenalart}, said)
+                   Ui.Raise(main.ToolStripSplitButton1, "OnDropDownItemClicked", New ToolStripItemClickedEventArgs(folders(Path.GetDirectoryName(page))))
+                   Assert.Equal({page}, Items(main.ListBox1).Take(1))
+                   main.ToolStripButton26.PerformClick()
                    main.ToolStripButton28.PerformClick()
                    Assert.Contains(page, Items(main.ListBox1))
                    Assert.DoesNotContain(top, Items(main.ListBox1))
