@@ -124,6 +124,7 @@ Partial Public Class メインウィンドウ
         Loop Until i > RichTextBox2.TextLength
 
         If RichTextBox2.Text.Length() = 0 Then
+            Me.Text = texts
             Exit Sub
         End If
 
