@@ -110,9 +110,13 @@ Public Class OpenPageTests
                    Dim main = Ui.Start(diary)
                    '書き込みを確かめるファイルの名前がフォルダーなので、書けません (root には読み取り専用のフォルダーも書けます)。
                    Directory.CreateDirectory(Path.Combine(book, "~$日記.hrktmp"))
+                   '先に Haruka 2006 形式でコピーを保存したので、保存ダイアログは二つ目の種類のままです。
+                   Ui.AnswerFile(main.SaveFileDialog1, Path.Combine(book, "2006.hrk"), 2)
+                   main.上書き保存SToolStripButton.PerformClick()
                    Dim said As New List(Of String)
                    Ui.AnswerMessage(DialogResult.Abort, said)
-                   Ui.AnswerFile(main.SaveFileDialog1, Nothing, 2)
+                   Ui.Answer(Sub(window) CType(window.CancelButton, Button).PerformClick())
+                   Ui.AnswerMessage(DialogResult.OK, said)
                    main.savefile()
                    Assert.Single(said)
                    Assert.StartsWith("ページの保存先にアクセスできません。", said(0))

@@ -91,15 +91,11 @@ Friend Module Ui
                End Sub)
     End Sub
 
-    ''' <summary>Answers a file dialog with a file name and a filter; with no name, picks the filter and cancels.</summary>
+    ''' <summary>Answers a file dialog with a file name and a filter.</summary>
     Sub AnswerFile(ByVal dialog As FileDialog, ByVal name As String, Optional ByVal filter As Integer = 1)
         Answer(Sub(window)
                    Dim types As ComboBox = CType(Field(dialog, "fileTypeComboBox"), ComboBox)
                    types.SelectedIndex = filter - 1
-                   If name Is Nothing Then
-                       CType(window.CancelButton, Button).PerformClick()
-                       Exit Sub
-                   End If
                    CType(Field(dialog, "fileNameComboBox"), ComboBox).Text = name
                    CType(Field(dialog, "openSaveButton"), Button).PerformClick()
                End Sub)
