@@ -1,4 +1,0 @@
-Partial Public Class メインウィンドウ
-    Inherits System.Windows.Forms.Form
-
-End Class
