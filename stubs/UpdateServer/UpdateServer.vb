@@ -22,7 +22,8 @@ Module UpdateServer
                 Dim file As String = Path.Combine(args(0), Uri.UnescapeDataString(New Uri(New Uri("http://127.0.0.1/"), target).AbsolutePath.TrimStart("/"c)))
                 Dim body As Byte() = If(IO.File.Exists(file), IO.File.ReadAllBytes(file), New Byte() {})
                 Dim status As String = If(IO.File.Exists(file) OrElse Directory.Exists(file), "200 OK", "404 Not Found")
-                Dim head As Byte() = Encoding.ASCII.GetBytes("HTTP/1.1 " & status & vbCrLf & "Content-Length: " & body.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
+                ' Mono keeps a proxied connection open unless Proxy-Connection also says close, and then reuses it after this server has closed it.
+                Dim head As Byte() = Encoding.ASCII.GetBytes("HTTP/1.1 " & status & vbCrLf & "Content-Length: " & body.Length & vbCrLf & "Connection: close" & vbCrLf & "Proxy-Connection: close" & vbCrLf & vbCrLf)
                 stream.Write(head, 0, head.Length)
                 stream.Write(body, 0, body.Length)
             End Using
