@@ -56,7 +56,7 @@ Partial Public Class メインウィンドウ
     Dim timer3count As Integer = 0
     Dim searchcount As Integer = 0
     Dim filepath As String = ""
-    Dim risizeconnt As Integer = 0
+    Dim resizecount As Integer = 0
     Private 起動中 As Boolean = False
 #Region "printstudy"
     Public BTHRPrint As New lsfrtfboxx.lsfrtfboxPrint

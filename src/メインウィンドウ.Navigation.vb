@@ -254,8 +254,8 @@ Partial Public Class メインウィンドウ
             Me.Opacity = 0
             Me.Refresh()
         End If
-        Dim autsh As Microsoft.Win32.RegistryKey = Registry.CurrentUser.OpenSubKey("Software\DALDEZA\Shinkansen\Haruka", False)
-        If autsh.GetValue("right") = "True" Then
+        Dim regkey As Microsoft.Win32.RegistryKey = Registry.CurrentUser.OpenSubKey("Software\DALDEZA\Shinkansen\Haruka", False)
+        If regkey.GetValue("right") = "True" Then
             SplitContainer1.Panel1.Controls.Add(SubPain)
             SplitContainer1.Panel2.Controls.Add(SplitContainer2)
         Else
@@ -355,18 +355,18 @@ Partial Public Class メインウィンドウ
         Dim fileinfo As SHFILEINFO = New SHFILEINFO
         Dim hSuccess As IntPtr = SHGetFileInfo(System.Windows.Forms.Application.ExecutablePath, _
         0, fileinfo, Marshal.SizeOf(fileinfo), &H101)
-        Dim iuhuh As Icon = Icon.FromHandle(fileinfo.hIcon)
+        Dim exeicon As Icon = Icon.FromHandle(fileinfo.hIcon)
         Try
             ブックマーク一覧DToolStripMenuItem.DropDownItems.Clear()
             Dim hozon As String = String.Empty
             For Each FILE As String In Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\DALDEZA\shinkansen\haruka\bookmark", "*.hrklnk")
                 Dim JLFILE = My.Computer.FileSystem.ReadAllText(FILE)
                 If System.IO.File.Exists(JLFILE) Then
-                    ブックマーク一覧DToolStripMenuItem.DropDownItems.Add(Path.GetFileNameWithoutExtension(FILE), iuhuh.ToBitmap())
+                    ブックマーク一覧DToolStripMenuItem.DropDownItems.Add(Path.GetFileNameWithoutExtension(FILE), exeicon.ToBitmap())
                 Else
-                    Dim ltya As ToolStripDropDownItem = _
-                        ブックマーク一覧DToolStripMenuItem.DropDownItems.Add(Path.GetFileNameWithoutExtension(FILE), iuhuh.ToBitmap())
-                    ltya.Enabled = False
+                    Dim bookmarkitem As ToolStripDropDownItem = _
+                        ブックマーク一覧DToolStripMenuItem.DropDownItems.Add(Path.GetFileNameWithoutExtension(FILE), exeicon.ToBitmap())
+                    bookmarkitem.Enabled = False
                 End If
             Next
         Catch ex As Exception
@@ -421,7 +421,7 @@ Partial Public Class メインウィンドウ
         jumplistcommon()
     End Sub
 
-    Private Sub Toolstrip2_PlaseOpen(ByVal sender As Object, ByVal e As System.EventArgs) Handles 開くOToolStripMenuItem.Click
+    Private Sub Toolstrip2_PlaceOpen(ByVal sender As Object, ByVal e As System.EventArgs) Handles 開くOToolStripMenuItem.Click
         toolstrip4_placeopen(contexttemptoolstrip4item)
         contexttemptoolstrip4item = Nothing
     End Sub
@@ -449,7 +449,7 @@ Partial Public Class メインウィンドウ
 
     End Sub
 
-    Private Sub Toolstrip2_Plasedelete(ByVal sender As Object, ByVal e As System.EventArgs) Handles このフォルダーをここから削除DToolStripMenuItem.Click
+    Private Sub Toolstrip2_PlaceDelete(ByVal sender As Object, ByVal e As System.EventArgs) Handles このフォルダーをここから削除DToolStripMenuItem.Click
         ToolStrip4.Items.Remove(contexttemptoolstrip4item)
         Dim Toolstrip4Key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\DALDEZA\Shinkansen\Haruka", True)
         Dim deletecount As Integer = Nothing
@@ -555,7 +555,7 @@ Partial Public Class メインウィンドウ
 
     Private Sub hybkanren(ByVal filepath As String)
 
-        For gio = 0 To 10
+        For i = 0 To 10
             Thread.Sleep(100)
             Application.DoEvents()
         Next

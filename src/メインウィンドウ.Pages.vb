@@ -53,10 +53,10 @@ Partial Public Class メインウィンドウ
                 Return False
             End If
             box.Rtf = root.GetElementsByTagName("notertf").Item(0).InnerText
-        Catch exjson As XmlException
+        Catch exxml As XmlException
             Try
                 box.LoadFile(path, RichTextBoxStreamType.RichText)
-            Catch exse As ArgumentException
+            Catch exrtf As ArgumentException
                 box.LoadFile(path, RichTextBoxStreamType.PlainText)
             End Try
         End Try
@@ -285,7 +285,7 @@ Partial Public Class メインウィンドウ
         If item Is Nothing Then Exit Sub
         If (System.Windows.Forms.Control.ModifierKeys And Keys.Control) = Keys.Control Then
             contexttemptoolstrip4item = item
-            Toolstrip2_Plasedelete(item, EventArgs.Empty)
+            Toolstrip2_PlaceDelete(item, EventArgs.Empty)
             Exit Sub
         End If
         If Directory.Exists(item.Name) = False Then

@@ -45,9 +45,9 @@ Partial Public Class メインウィンドウ
         If locate <> Me.Size OrElse menowstate <> state Then
             locate = Me.Size
             menowstate = state
-            risizeconnt = 1
-        ElseIf risizeconnt = 1 Then
-            risizeconnt = 0
+            resizecount = 1
+        ElseIf resizecount = 1 Then
+            resizecount = 0
             resizeendeve()
         End If
     End Sub

@@ -93,7 +93,7 @@ Partial Public Class メインウィンドウ
         End If
     End Sub
 
-    Public Sub NomalUpdateUser()
+    Public Sub NormalUpdateUser()
         お待ちください.Show()
         お待ちください.Refresh()
         If 手動更新.IsBusy Then

@@ -103,7 +103,7 @@ Partial Public Class メインウィンドウ
                 Timer3.Enabled = True
                 Exit Sub
             End If
-        Catch eee As System.ArgumentException
+        Catch ex As System.ArgumentException
             If TextBox1.Text = "" Then
                 Timer3.Enabled = True
                 Exit Sub
@@ -114,7 +114,7 @@ Partial Public Class メインウィンドウ
                 Exit Sub
             End If
 
-        Catch eex As System.IO.IOException
+        Catch ex As System.IO.IOException
             Me.Text = nametimer & savenow
             savefileioexmsg()
             Me.Text = nametimer
@@ -249,7 +249,7 @@ Partial Public Class メインウィンドウ
                             Dim fs As New FileStream(tempFileName, FileMode.Create)
                             serializer.Serialize(fs, XML)
                             fs.Close()
-                        Catch dae As System.NullReferenceException
+                        Catch ex As System.NullReferenceException
                             Dim data As Byte() = _
                                 System.Text.Encoding.UTF8.GetBytes( _
                                     RichTextBox1.Rtf)
@@ -329,7 +329,7 @@ Partial Public Class メインウィンドウ
                             Dim fs As New FileStream(tempFileName, FileMode.Create)
                             serializer.Serialize(fs, XML)
                             fs.Close()
-                        Catch dae As System.NullReferenceException
+                        Catch ex As System.NullReferenceException
                             XML.encode = False
                             XML.notertf = RichTextBox1.Rtf
 
@@ -352,13 +352,13 @@ Partial Public Class メインウィンドウ
 
                 End If
 
-            Catch exjson As System.Xml.XmlException
+            Catch exxml As System.Xml.XmlException
                 Try
                     RichTextBox2.LoadFile(TextBox1.Text, RichTextBoxStreamType.RichText)
                     RichTextBox1.SaveFile(tempFileName)
                     File.Copy(tempFileName, TextBox1.Text, True)
                     File.Delete(tempFileName)
-                Catch exse As System.ArgumentException
+                Catch exrtf As System.ArgumentException
                     RichTextBox1.SaveFile(tempFileName, RichTextBoxStreamType.PlainText)
                     File.Copy(tempFileName, TextBox1.Text, True)
                     File.Delete(tempFileName)

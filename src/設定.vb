@@ -26,7 +26,7 @@ Public Class 設定
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        My.Forms.メインウィンドウ.NomalUpdateUser()
+        My.Forms.メインウィンドウ.NormalUpdateUser()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click

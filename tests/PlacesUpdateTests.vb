@@ -80,7 +80,7 @@ Public Class PlacesUpdateTests
         Ui.Run(Sub()
                    Dim main = Start()
                    Dim server As Process = Serve(update)
-                   main.NomalUpdateUser()
+                   main.NormalUpdateUser()
                    Assert.True(MyProject.Forms.お待ちください.Visible)
                    Assert.True(Wait(Function() MyProject.Forms.スマート文祐アップデート.Visible))
                    Assert.Equal("http://www.noteapp.example/app/haruka22.exe", MyProject.Forms.スマート文祐アップデート.パス.Text)
@@ -134,7 +134,7 @@ Public Class PlacesUpdateTests
     Private Sub Check(ByVal main As looseleaf.メインウィンドウ, ByVal said As List(Of String))
         Dim count As Integer = said.Count + 1
         Ui.AnswerMessage(DialogResult.OK, said)
-        main.NomalUpdateUser()
+        main.NormalUpdateUser()
         Assert.True(Wait(Function() said.Count = count))
     End Sub
 
