@@ -18,11 +18,11 @@ Public Class WaitForm
         Format.LineAlignment = StringAlignment.Near
         Format.Trimming = StringTrimming.EllipsisCharacter
         '白
-        .DrawString(Label1.Text, Label1.Font, New SolidBrush(Color.FromArgb(&H19, Color.White)), New Rectangle(&H4, &H1, Label1.Width, Label1.Height), Format)
-        .DrawString(Label1.Text, Label1.Font, New SolidBrush(Color.FromArgb(&H32, Color.LightGray)), New Rectangle(&H3, &H0, Label1.Width, Label1.Height), Format)
-        .DrawString(Label1.Text, Label1.Font, New SolidBrush(Color.FromArgb(&H4B, Color.Gray)), New Rectangle(&H2, -1, Label1.Width, Label1.Height), Format)
+        .DrawString(Label1.Text, Label1.Font, New SolidBrush(Color.FromArgb(25, Color.White)), New Rectangle(4, 1, Label1.Width, Label1.Height), Format)
+        .DrawString(Label1.Text, Label1.Font, New SolidBrush(Color.FromArgb(50, Color.LightGray)), New Rectangle(3, 0, Label1.Width, Label1.Height), Format)
+        .DrawString(Label1.Text, Label1.Font, New SolidBrush(Color.FromArgb(75, Color.Gray)), New Rectangle(2, -1, Label1.Width, Label1.Height), Format)
         '実際のテキスト
-        .DrawString(Label1.Text, Label1.Font, New SolidBrush(Color.Black), New Rectangle(&H1, -2, Label1.Width, Label1.Height), Format)
+        .DrawString(Label1.Text, Label1.Font, New SolidBrush(Color.Black), New Rectangle(1, -2, Label1.Width, Label1.Height), Format)
       Catch ex As Exception
       End Try
     End With

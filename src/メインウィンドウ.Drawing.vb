@@ -75,7 +75,7 @@ Partial Public Class メインウィンドウ
                     ' top at Y+6.
                     Dim rect As New RectangleF(e.Bounds.X + 34 _
                                                , e.Bounds.Y + 6 _
-                                               , CType(Me.ListBox1.ClientRectangle.Width - 34, Single) _
+                                               , Me.ListBox1.ClientRectangle.Width - 34 _
                                                , 32)
                     e.Graphics.DrawString(Path.GetFileNameWithoutExtension(str) _
                                           , New Font(SystemInformation.MenuFont.FontFamily, 9, FontStyle.Regular) _
@@ -96,8 +96,8 @@ Partial Public Class メインウィンドウ
 
                     Dim rect As New RectangleF(e.Bounds.X + 2 _
                                              , e.Bounds.Y + 2 _
-                                             , CType(Me.ListBox1.ClientRectangle.Width - 2, Single) _
-                                             , CType(e.Bounds.Height, Single))
+                                             , Me.ListBox1.ClientRectangle.Width - 2 _
+                                             , e.Bounds.Height)
                     sf.Alignment = StringAlignment.Center
                     e.Graphics.DrawString(str _
                                           , New Font(SystemInformation.MenuFont.FontFamily, 9, FontStyle.Regular) _
@@ -108,8 +108,8 @@ Partial Public Class メインウィンドウ
                 ElseIf str = search404.ToString.Replace("{0}", 検索ペイン.Text) Then
                     Dim rect As New RectangleF(e.Bounds.X + 2 _
                                              , e.Bounds.Y + 2 _
-                                             , CType(Me.ListBox1.ClientRectangle.Width - 2, Single) _
-                                             , CType(e.Bounds.Height, Single))
+                                             , Me.ListBox1.ClientRectangle.Width - 2 _
+                                             , e.Bounds.Height)
                     sf.Alignment = StringAlignment.Center
                     e.Graphics.DrawString(str _
                                           , New Font(SystemInformation.MenuFont.FontFamily, 9, FontStyle.Regular) _
@@ -120,8 +120,8 @@ Partial Public Class メインウィンドウ
                 ElseIf str <> "" Then
                     Dim rect As New RectangleF(e.Bounds.X + 2 _
                                              , e.Bounds.Y + 8 _
-                                             , CType(Me.ListBox1.ClientRectangle.Width - 2, Single) _
-                                             , CType(e.Bounds.Height, Single))
+                                             , Me.ListBox1.ClientRectangle.Width - 2 _
+                                             , e.Bounds.Height)
                     sf.Alignment = StringAlignment.Center
                     e.Graphics.DrawString(str _
                                        , New Font(SystemInformation.MenuFont.FontFamily, 12, FontStyle.Regular) _
@@ -138,7 +138,7 @@ Partial Public Class メインウィンドウ
                     e.Graphics.DrawImage(My.Resources.documenticon, e.Bounds.X + 2, e.Bounds.Y + 6, 32, 32)
                     Dim rect As New RectangleF(e.Bounds.X + 34 _
                                                , e.Bounds.Y + 6 _
-                                               , CType(Me.ListBox1.ClientRectangle.Width - 34, Single) _
+                                               , Me.ListBox1.ClientRectangle.Width - 34 _
                                                , 32)
                     e.Graphics.DrawString(Path.GetFileNameWithoutExtension(str) _
                                           , New Font(SystemInformation.MenuFont.FontFamily, 9, FontStyle.Regular) _
@@ -155,8 +155,8 @@ Partial Public Class メインウィンドウ
                 ElseIf str <> "" Then
                     Dim rect As New RectangleF(e.Bounds.X + 2 _
                                              , e.Bounds.Y + 8 _
-                                             , CType(Me.ListBox1.ClientRectangle.Width - 2, Single) _
-                                             , CType(e.Bounds.Height, Single))
+                                             , Me.ListBox1.ClientRectangle.Width - 2 _
+                                             , e.Bounds.Height)
                     sf.Alignment = StringAlignment.Center
                     e.Graphics.DrawString(str _
                                           , New Font(SystemInformation.MenuFont.FontFamily, 12, FontStyle.Regular) _
@@ -202,7 +202,7 @@ Partial Public Class メインウィンドウ
                     e.Graphics.DrawImage(My.Resources.documenticon, e.Bounds.X + 2, e.Bounds.Y + 6, 32, 32)
                     Dim rect As New RectangleF(e.Bounds.X + 34 _
                                                , e.Bounds.Y + 6 _
-                                               , CType(Me.ListBox2.ClientRectangle.Width - 34, Single) _
+                                               , Me.ListBox2.ClientRectangle.Width - 34 _
                                                , 32)
                     e.Graphics.DrawString(Path.GetFileNameWithoutExtension(str) _
                                           , New Font(SystemInformation.MenuFont.FontFamily, 9, FontStyle.Regular) _
@@ -217,8 +217,8 @@ Partial Public Class メインウィンドウ
                     e.Graphics.DrawImage(My.Resources.kanren404, e.Bounds.X + 2, e.Bounds.Y + 4, 48, 48)
                     Dim rect As New RectangleF(e.Bounds.X + 48 _
                                               , e.Bounds.Y + 4 _
-                                              , CType(Me.ListBox2.ClientRectangle.Width - 48, Single) _
-                                              , CType(e.Bounds.Height, Single))
+                                              , Me.ListBox2.ClientRectangle.Width - 48 _
+                                              , e.Bounds.Height)
                     sf.Alignment = StringAlignment.Near
                     e.Graphics.DrawString(str _
                                          , New Font(SystemInformation.MenuFont.FontFamily, 12, FontStyle.Regular) _
@@ -235,8 +235,8 @@ Partial Public Class メインウィンドウ
                 ElseIf str <> "" Then
                     Dim rect As New RectangleF(e.Bounds.X + 2 _
                                              , e.Bounds.Y + 8 _
-                                             , CType(Me.ListBox2.ClientRectangle.Width - 2, Single) _
-                                             , CType(e.Bounds.Height, Single))
+                                             , Me.ListBox2.ClientRectangle.Width - 2 _
+                                             , e.Bounds.Height)
                     sf.Alignment = StringAlignment.Center
                     e.Graphics.DrawString(str _
                                        , New Font(SystemInformation.MenuFont.FontFamily, 12, FontStyle.Regular) _
@@ -253,7 +253,7 @@ Partial Public Class メインウィンドウ
                     e.Graphics.DrawImage(My.Resources.documenticon, e.Bounds.X + 2, e.Bounds.Y + 6, 32, 32)
                     Dim rect As New RectangleF(e.Bounds.X + 34 _
                                                , e.Bounds.Y + 6 _
-                                               , CType(Me.ListBox2.ClientRectangle.Width - 34, Single) _
+                                               , Me.ListBox2.ClientRectangle.Width - 34 _
                                                , 32)
                     e.Graphics.DrawString(Path.GetFileNameWithoutExtension(str) _
                                           , New Font(SystemInformation.MenuFont.FontFamily, 9, FontStyle.Regular) _
@@ -265,8 +265,8 @@ Partial Public Class メインウィンドウ
                     e.Graphics.DrawImage(My.Resources.kanren404, e.Bounds.X + 2, e.Bounds.Y + 4, 48, 48)
                     Dim rect As New RectangleF(e.Bounds.X + 48 _
                                               , e.Bounds.Y + 4 _
-                                              , CType(Me.ListBox2.ClientRectangle.Width - 48, Single) _
-                                              , CType(e.Bounds.Height, Single))
+                                              , Me.ListBox2.ClientRectangle.Width - 48 _
+                                              , e.Bounds.Height)
                     sf.Alignment = StringAlignment.Near
                     e.Graphics.DrawString(str _
                                          , New Font(SystemInformation.MenuFont.FontFamily, 12, FontStyle.Regular) _
@@ -284,8 +284,8 @@ Partial Public Class メインウィンドウ
                 ElseIf str <> "" Then
                     Dim rect As New RectangleF(e.Bounds.X + 2 _
                                              , e.Bounds.Y + 8 _
-                                             , CType(Me.ListBox2.ClientRectangle.Width - 2, Single) _
-                                             , CType(e.Bounds.Height, Single))
+                                             , Me.ListBox2.ClientRectangle.Width - 2 _
+                                             , e.Bounds.Height)
                     sf.Alignment = StringAlignment.Center
                     e.Graphics.DrawString(str _
                                           , New Font(SystemInformation.MenuFont.FontFamily, 12, FontStyle.Regular) _
@@ -369,7 +369,7 @@ Partial Public Class メインウィンドウ
             Dim forecolor As System.Drawing.Color = ProfessionalColors.MenuStripGradientBegin
             Dim backcolor As System.Drawing.Color = ProfessionalColors.MenuStripGradientEnd
             Dim brush As System.Drawing.Drawing2D.LinearGradientBrush
-            Dim gradientRectangle As System.Drawing.RectangleF = New System.Drawing.RectangleF(0, 0, CType(TableLayoutPanel1.Width, Single), CType(TableLayoutPanel1.Height, Single))
+            Dim gradientRectangle As System.Drawing.RectangleF = New System.Drawing.RectangleF(0, 0, TableLayoutPanel1.Width, TableLayoutPanel1.Height)
             brush = New System.Drawing.Drawing2D.LinearGradientBrush(gradientRectangle, forecolor, backcolor, System.Drawing.Drawing2D.LinearGradientMode.Horizontal)
             Dim g As Graphics = e.Graphics
             g.FillRectangle(brush, gradientRectangle)
@@ -391,7 +391,7 @@ Partial Public Class メインウィンドウ
             Dim forecolor As System.Drawing.Color = ProfessionalColors.MenuStripGradientBegin
             Dim backcolor As System.Drawing.Color = ProfessionalColors.MenuStripGradientEnd
             Dim brush As System.Drawing.Drawing2D.LinearGradientBrush
-            Dim gradientRectangle As System.Drawing.RectangleF = New System.Drawing.RectangleF(0, 0, CType(TableLayoutPanel1.Width, Single), CType(TableLayoutPanel1.Height, Single))
+            Dim gradientRectangle As System.Drawing.RectangleF = New System.Drawing.RectangleF(0, 0, TableLayoutPanel1.Width, TableLayoutPanel1.Height)
 
             ' Vertical gradient with the colors swapped: End at the top, Begin at the bottom.
             brush = New System.Drawing.Drawing2D.LinearGradientBrush(gradientRectangle, backcolor, forecolor, System.Drawing.Drawing2D.LinearGradientMode.Vertical)
@@ -410,7 +410,7 @@ Partial Public Class メインウィンドウ
             Dim brush As System.Drawing.Drawing2D.LinearGradientBrush
             ' Using the form's width as the span makes the menu's horizontal gradient match the
             ' one me_Paint lays over the form.
-            Dim gradientRectangle As System.Drawing.RectangleF = New System.Drawing.RectangleF(0, 0, CType(Me.Width, Single), CType(MenuStrip2.Height, Single))
+            Dim gradientRectangle As System.Drawing.RectangleF = New System.Drawing.RectangleF(0, 0, Me.Width, MenuStrip2.Height)
             brush = New System.Drawing.Drawing2D.LinearGradientBrush(gradientRectangle, forecolor, backcolor, System.Drawing.Drawing2D.LinearGradientMode.Horizontal)
             Dim g As Graphics = e.Graphics
             g.FillRectangle(brush, gradientRectangle)
@@ -432,7 +432,7 @@ Partial Public Class メインウィンドウ
             Dim forecolor As System.Drawing.Color = ProfessionalColors.MenuStripGradientBegin
             Dim backcolor As System.Drawing.Color = ProfessionalColors.MenuStripGradientEnd
             Dim brush As System.Drawing.Drawing2D.LinearGradientBrush
-            Dim gradientRectangle As System.Drawing.RectangleF = New System.Drawing.RectangleF(0, 0, CType(ToolStrip2.Width, Single), CType(ToolStrip2.Height, Single))
+            Dim gradientRectangle As System.Drawing.RectangleF = New System.Drawing.RectangleF(0, 0, ToolStrip2.Width, ToolStrip2.Height)
             ' LinearGradientBrush throws on a rectangle with zero width or height; the Catch then
             ' skips the fill for that paint.
             brush = New System.Drawing.Drawing2D.LinearGradientBrush(gradientRectangle, backcolor, forecolor, System.Drawing.Drawing2D.LinearGradientMode.Vertical)
@@ -451,7 +451,7 @@ Partial Public Class メインウィンドウ
             Dim brush As System.Drawing.Drawing2D.LinearGradientBrush
             ' Form.Width and Height include the border and title bar, so the rectangle reaches
             ' past the client area and is clipped there.
-            Dim gradientRectangle As System.Drawing.RectangleF = New System.Drawing.RectangleF(0, 0, CType(Me.Width, Single), CType(Me.Height, Single))
+            Dim gradientRectangle As System.Drawing.RectangleF = New System.Drawing.RectangleF(0, 0, Me.Width, Me.Height)
             brush = New System.Drawing.Drawing2D.LinearGradientBrush(gradientRectangle, forecolor, backcolor, System.Drawing.Drawing2D.LinearGradientMode.Horizontal)
             Dim g As Graphics = e.Graphics
             g.FillRectangle(brush, gradientRectangle)
@@ -472,7 +472,7 @@ Partial Public Class メインウィンドウ
             Dim backcolor As System.Drawing.Color = ProfessionalColors.MenuStripGradientEnd
             Dim forecolor As System.Drawing.Color = ProfessionalColors.MenuStripGradientBegin
             Dim brush As System.Drawing.Drawing2D.LinearGradientBrush
-            Dim gradientRectangle As System.Drawing.RectangleF = New System.Drawing.RectangleF(0, 0, CType(Panel1.Width, Single), CType(Panel1.Height, Single))
+            Dim gradientRectangle As System.Drawing.RectangleF = New System.Drawing.RectangleF(0, 0, Panel1.Width, Panel1.Height)
             brush = New System.Drawing.Drawing2D.LinearGradientBrush(gradientRectangle, forecolor, backcolor, System.Drawing.Drawing2D.LinearGradientMode.Horizontal)
             Dim g As Graphics = e.Graphics
             g.FillRectangle(brush, gradientRectangle)

@@ -60,7 +60,7 @@ Partial Public Class メインウィンドウ
         Catch ex As Exception
             e.Result = ""
             MessageBox.Show("バージョンIDが記録されていないため、自動更新のチェックが行えませんでした。" & HarukaName & "を再インストールする必要がある可能性があります。", _
-                            "" & HarukaName & "", _
+                            HarukaName, _
                             MessageBoxButtons.OK, _
                             MessageBoxIcon.Error)
         End Try
@@ -354,7 +354,7 @@ Partial Public Class メインウィンドウ
 
         Dim fileinfo As SHFILEINFO = New SHFILEINFO
         Dim hSuccess As IntPtr = SHGetFileInfo(System.Windows.Forms.Application.ExecutablePath, _
-        0, fileinfo, Marshal.SizeOf(fileinfo), &H101)
+        0, fileinfo, Marshal.SizeOf(fileinfo), SHGFI_ICON Or SHGFI_SMALLICON)
         Dim exeicon As Icon = Icon.FromHandle(fileinfo.hIcon)
         Try
             ブックマーク一覧DToolStripMenuItem.DropDownItems.Clear()
@@ -452,7 +452,7 @@ Partial Public Class メインウィンドウ
     Private Sub Toolstrip2_PlaceDelete(ByVal sender As Object, ByVal e As System.EventArgs) Handles このフォルダーをここから削除DToolStripMenuItem.Click
         ToolStrip4.Items.Remove(contexttemptoolstrip4item)
         Dim Toolstrip4Key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\DALDEZA\Shinkansen\Haruka", True)
-        Dim deletecount As Integer = Nothing
+        Dim deletecount As Integer
         Try
             deletecount = 0
             Do
@@ -525,7 +525,7 @@ Partial Public Class メインウィンドウ
                                             If kensakucount <> SearchCount Then
                                                 kensakucount += 1 '例え関連に引っかかったとしても一致しない限り追加はしない。
                                             Else
-                                                If CStr(ListBox2.Items.Item(0).ToString()) = searchwait Then
+                                                If ListBox2.Items.Item(0).ToString() = searchwait Then
                                                     ListBox2.Items.RemoveAt(0)
                                                 End If
                                                 ListBox2.Items.Add(filepath2)
@@ -539,8 +539,8 @@ Partial Public Class メインウィンドウ
                         Next
                     End If
                 Next
-                If CStr(ListBox2.Items.Item(0).ToString()) = searchwait Then
-                    If CStr(ListBox2.Items.Item(0).ToString()) = searchwait Then
+                If ListBox2.Items.Item(0).ToString() = searchwait Then
+                    If ListBox2.Items.Item(0).ToString() = searchwait Then
                         ListBox2.Items.RemoveAt(0)
                     End If
                     ListBox2.Items.Add(kanren404)

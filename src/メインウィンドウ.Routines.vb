@@ -13,8 +13,8 @@ Partial Public Class メインウィンドウ
 
     Private Sub textbox1textclear()
         fileunlock()
-        SendMessage(Panel1.Handle, WM_SETREDRAW, 0, 0)
-        SendMessage(SplitContainer1.Handle, WM_SETREDRAW, 0, 0)
+        SendMessage(Panel1.Handle, WM_SETREDRAW, Win32False, 0)
+        SendMessage(SplitContainer1.Handle, WM_SETREDRAW, Win32False, 0)
         If TextBox1.Text = "" Then
             SplitContainer1.Visible = False
             ToolStripSplitButton2.Enabled = False
@@ -43,8 +43,8 @@ Partial Public Class メインウィンドウ
             RichTextBox1.ContextMenuStrip = Nothing
         End If
         If 起動中 = False Then
-            SendMessage(Panel1.Handle, WM_SETREDRAW, 1, 0)
-            SendMessage(SplitContainer1.Handle, WM_SETREDRAW, 1, 0)
+            SendMessage(Panel1.Handle, WM_SETREDRAW, Win32True, 0)
+            SendMessage(SplitContainer1.Handle, WM_SETREDRAW, Win32True, 0)
             Refresh()
         End If
     End Sub
@@ -188,7 +188,7 @@ Partial Public Class メインウィンドウ
             Dim newcolor1 As Object = RichTextBox2.SelectionColor
             If RichTextBox2.SelectionFont.FontFamily.Name <> strFontName Or _
             RichTextBox2.SelectionFont.Size <> intFontSize Or _
-            strFontColor.ToString() <> String.Format("#{0:X2}{1:X2}{2:X2}", newcolor1.R, newcolor1.G, newcolor1.B) Then
+            strFontColor <> String.Format("#{0:X2}{1:X2}{2:X2}", newcolor1.R, newcolor1.G, newcolor1.B) Then
 
                 htmlt &= "</span><span style=""font-family: " & RichTextBox2.SelectionFont.FontFamily.Name & "; font-size: " & RichTextBox2.SelectionFont.Size & "pt; color: " & String.Format("#{0:X2}{1:X2}{2:X2}", newcolor1.R, newcolor1.G, newcolor1.B) & """>"
             End If
@@ -275,7 +275,7 @@ Partial Public Class メインウィンドウ
     End Sub
 
     Public Sub explorer()
-        SendMessage(ListBox1.Handle, WM_SETREDRAW, 0, 0)
+        SendMessage(ListBox1.Handle, WM_SETREDRAW, Win32False, 0)
         ListBox1.Items.Clear()
 
         If TextBox4.Text = "" Then
@@ -325,7 +325,7 @@ Partial Public Class メインウィンドウ
             End Try
         End If
         ListBox1.Items.Add(listspace)
-        SendMessage(ListBox1.Handle, WM_SETREDRAW, 1, 0)
+        SendMessage(ListBox1.Handle, WM_SETREDRAW, Win32True, 0)
         ListBox1.Invalidate()
     End Sub
 

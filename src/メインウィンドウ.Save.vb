@@ -29,8 +29,7 @@ Partial Public Class メインウィンドウ
             SaveFileDialog1.FileName = namea.Replace(" - " & HarukaName & savenow, "")
             Dim tempFileName = Path.GetTempFileName
             File.Delete(tempFileName)
-            tempFileName = tempFileName.ToString() _
-                    .Replace(".tmp", ".hrk")
+            tempFileName = tempFileName.Replace(".tmp", ".hrk")
             SaveFileDialog1.Filter = "Daldeza Looseleafノート|*.hrk|Haruka 2006形式メモ|*.hrk"
             Dim saveresult = SaveFileDialog1.ShowDialog
             If saveresult = Windows.Forms.DialogResult.OK And SaveFileDialog1.FileName.Length And SaveFileDialog1.FilterIndex = 1 Then
@@ -146,8 +145,7 @@ Partial Public Class メインウィンドウ
         End If
         Dim tempFileName = Path.GetTempFileName
         File.Delete(tempFileName)
-        tempFileName = tempFileName.ToString() _
-            .Replace(".tmp", ".hrk")
+        tempFileName = tempFileName.Replace(".tmp", ".hrk")
         Dim filenamea As String
         filenamea = TextBox1.Text
 
