@@ -146,8 +146,6 @@ Partial Public Class メインウィンドウ
         Dim tempFileName = Path.GetTempFileName
         File.Delete(tempFileName)
         tempFileName = tempFileName.Replace(".tmp", ".hrk")
-        Dim filenamea As String
-        filenamea = TextBox1.Text
 
         If RichTextBox1.ReadOnly = False Then
             Try
